@@ -1,0 +1,100 @@
+Imports System.Data.OleDb
+Imports System.Windows.Forms
+
+Module Module1
+    '    .mdb file details
+    Public st As String = "provider=Microsoft.Jet.OLEDB.4.0;Data Source=MDMDistributor.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+    ''' <summary>
+    ''' Built once from st when the module loads. Later code reuses st for query text, and that does
+    ''' not change this connection's string.
+    ''' </summary>
+    Public cn As OleDbConnection = New OleDbConnection(st)
+
+    Public adp As OleDbDataAdapter = New OleDbDataAdapter()
+    Public ds As DataSet = New DataSet()
+    Public stPrint, startDat As String
+    Public sblock(5) As String
+    ''' <summary>
+    ''' Sized 0 to 12 so a month number indexes its name directly; slot 0 stays unused.
+    ''' </summary>
+    Public smonth(12) As String
+    Public CHty As String = "DELIVERY CHALLAN"
+    Public PrintFlag, r, i, k, p As Integer
+    Public dsDepo As DataSet = New DataSet()
+    Public ds1 As DataSet = New DataSet()
+    Public dsPri As DataSet = New DataSet()
+    Public pds As DataSet = New DataSet()
+    Public stock_ds As DataSet = New DataSet()
+    Public mm As MainMenu = New MainMenu()
+    Public period, uuid, uuname, utype As String
+    Public arr As Integer()
+    Public cmd As OleDbCommand
+    Public CH, PNO, INV, BIL, CHstr, ponum, bty As String
+    Public diff As Double = 0
+    Public t, b As Double
+    Public [type] As String
+    ' secFl conFl is used for custmisation
+    Public secFl As Integer = 0
+    Public conFl As Integer = 0
+    Public BUSI_YEAR As String = "1718"
+    Public noOfField As Integer
+    Public NONnoOfField As Integer
+    Public sitem As String()
+
+    ''' <summary>
+    ''' Loads Commo names into sitem from index 1. For 4 rows, sitem(1) to sitem(4) hold names and
+    ''' sitem(0) stays empty. An empty table leaves only slot 0.
+    ''' </summary>
+    Sub noCommo()
+        st = "select * from Commo order by commodity"
+        adp = New OleDbDataAdapter(st, cn)
+        ds1 = New DataSet()
+        r = adp.Fill(ds1, "cha")
+        ' Two fields per commodity, so 4 rows give 8 and an empty table gives 0.
+        noOfField = 2 * r
+        ReDim sitem(r)
+        For i = 0 To r - 1
+            sitem(i + 1) = ds1.Tables("cha").Rows(i)(0).ToString
+        Next i
+    End Sub
+
+    ''' <summary>
+    ''' Shares sitem, ds1, r and i with noCommo, so whichever ran last decides their contents. Any
+    ''' exception is caught and dropped, leaving NONnoOfField unchanged if Fill fails.
+    ''' </summary>
+    Sub NONnoCommo()
+        Dim ee As Exception
+        Try
+            st = "select * from NonCommo order by commodity"
+            adp = New OleDbDataAdapter(st, cn)
+            ds1 = New DataSet()
+            r = adp.Fill(ds1, "cha")
+            NONnoOfField = 2 * r
+            ReDim sitem(r)
+            For i = 0 To r - 1
+                sitem(i + 1) = ds1.Tables("cha").Rows(i)(0).ToString
+            Next i
+        Catch ee
+        End Try
+    End Sub
+
+    Sub initItem()
+        sblock(1) = "Saltora"
+        sblock(2) = "Mejia"
+        sblock(3) = "Municipality"
+        sblock(4) = "Onda"
+        sblock(5) = "Borjora"
+        smonth(1) = "Jan."
+        smonth(2) = "Feb."
+        smonth(3) = "Mar."
+        smonth(4) = "Apr."
+        smonth(5) = "May."
+        smonth(6) = "Jun."
+        smonth(7) = "Jul."
+        smonth(8) = "Aug."
+        smonth(9) = "Sep."
+        smonth(10) = "Oct."
+        smonth(11) = "Nov."
+        smonth(12) = "Dec."
+    End Sub
+End Module
