@@ -322,5 +322,54 @@ ee:
         End Try
     End Sub
 
+    Private Sub releaseObject(ByVal obj As Object)
+        Try
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            obj = Nothing
+        Catch ex As Exception
+            obj = Nothing
+        Finally
+            GC.Collect()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the due list of sss in dg1 with its count in co, a TOTAL row, each row's total in
+    ''' TotalQty (the last column) and a check box column. Seven fixed columns come before the
+    ''' commodities.
+    ''' </summary>
+    Sub display(ByVal sss As String)
+        Try
+            dg1.Columns.Remove("checkBoxColumn")
+        Catch ex As Exception
+        End Try
+        adp = New OleDbDataAdapter(sss, cn)
+        dsPri = New DataSet
+        r = adp.Fill(dsPri, "cha")
+        co.Text = r
+        dg1.DataSource = dsPri
+        dg1.DataMember = "cha"
+
+        Dim lastrow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+        Dim totalvalue, totalValue2 As Double
+        lastrow.Cells(1).Value = "  TOTAL ="
+        lastrow.DefaultCellStyle.BackColor = Color.LightPink
+        For i = 7 To dg1.ColumnCount - 1
+            totalvalue = 0
+            For p = 0 To dg1.RowCount - 1
+                totalvalue = totalvalue + Val(dg1.Rows(p).Cells(i).FormattedValue.ToString)
+            Next
+            lastrow.Cells(i).Value = Format(totalvalue, "0.00")
+        Next
+        For i = 0 To dg1.RowCount - 1
+            totalValue2 = 0
+            For p = 7 To dg1.ColumnCount - 2
+                totalValue2 = totalValue2 + Val(dg1.Rows(i).Cells(p).FormattedValue.ToString)
+            Next
+            dg1.Rows(i).Cells(p).Value = Format(totalValue2, "0.00")
+            dg1.Rows(i).Cells(p).Style.BackColor = Color.LightPink
+        Next
+        dg1.Columns.Add(New DataGridViewCheckBoxColumn() With {.Name = "checkBoxColumn", .HeaderText = ""})
+    End Sub
 
 End Class

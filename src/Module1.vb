@@ -97,4 +97,28 @@ Module Module1
         smonth(11) = "Nov."
         smonth(12) = "Dec."
     End Sub
+
+    ''' <summary>
+    ''' The quantity of the commodity already issued to the school for the month, 0 when none. The
+    ''' week is not stored with a challan, so it plays no part. Fill leaves cn as it found it.
+    ''' </summary>
+    Function qtyAlready(ByVal comm As String, ByVal forMonth As String, ByVal forWeek As String, ByVal dealerCode As String) As Double
+        Dim ada As New OleDbDataAdapter("select sum(Qty) from MemoMaster m, MemoItem i where m.MemoNo=i.MemoNo and forMonth=? and DealerCode=? and Commodity=?", cn)
+        ada.SelectCommand.Parameters.AddWithValue("?", forMonth)
+        ada.SelectCommand.Parameters.AddWithValue("?", dealerCode)
+        ada.SelectCommand.Parameters.AddWithValue("?", comm)
+        Dim dq As New DataSet
+        ada.Fill(dq, "cha")
+        Return Val(dq.Tables("cha").Rows(0)(0).ToString)
+    End Function
+
+    ''' <summary>
+    ''' Warns when the school already has a challan for the month, as createALLMemo checks.
+    ''' </summary>
+    Sub MemoExist(ByVal forMonth As String, ByVal dname As String)
+        Dim ada As New OleDbDataAdapter("select * from MemoMaster where forMonth=? and Dname=?", cn)
+        ada.SelectCommand.Parameters.AddWithValue("?", forMonth)
+        ada.SelectCommand.Parameters.AddWithValue("?", dname)
+        If ada.Fill(New DataSet, "cha") > 0 Then MsgBox(" Already Exist Challan. for the School " & dname & " of the Month.")
+    End Sub
 End Module

@@ -1,0 +1,77 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Each test runs on a fresh database made from the schema in a temporary folder, which becomes
+''' the current folder (Module1's cn opens a relative path). Dialogs are answered by a timer.
+''' </summary>
+Public MustInherit Class TestDb
+    Implements IDisposable
+
+    Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "seltevan-" & Guid.NewGuid().ToString("N"))
+    ''' <summary>The texts of the dialogs answered so far.</summary>
+    Protected ReadOnly Shown As New List(Of String)
+    ''' <summary>The answers the next dialogs get, in order; OK (or Yes) when none is left.</summary>
+    Protected ReadOnly Answers As New Queue(Of DialogResult)
+    Private WithEvents answerer As New Timer() With {.Interval = 50}
+
+    Protected Sub New()
+        Directory.CreateDirectory(Folder)
+        Environment.CurrentDirectory = Folder
+        cn.Close()
+        answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        answerer.Stop()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        cn.Close()
+        Environment.CurrentDirectory = Path.GetTempPath()
+    End Sub
+
+    Private Sub answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal Then Continue For
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Shown.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+            Dim answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            If answer = DialogResult.OK AndAlso f.GetType().Name = "MessageBoxForm" AndAlso CStr(text.GetValue(f)).Contains("?") Then answer = DialogResult.Yes
+            f.DialogResult = answer
+        Next
+    End Sub
+
+    Protected Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+        Dim opened = cn.State = ConnectionState.Closed
+        If opened Then cn.Open()
+        Try
+            Dim command = OleDb("OleDbCommand", sql, cn)
+            For Each v In values
+                command.Parameters.AddWithValue("?", v)
+            Next
+            command.ExecuteNonQuery()
+        Finally
+            If opened Then cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A new object of the program's own OleDb class (System.Data has one of the same name).</summary>
+    Protected Shared Function OleDb(ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(cn.GetType().Assembly.GetType("System.Data.OleDb." & name), args)
+    End Function
+
+    Protected Shared Function Rows(ByVal sql As String, ByVal ParamArray values() As Object) As DataRowCollection
+        Return Table(sql, values).Rows
+    End Function
+
+    Protected Shared Function Table(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim adapter = OleDb("OleDbDataAdapter", sql, cn)
+        For Each v In values
+            adapter.SelectCommand.Parameters.AddWithValue("?", v)
+        Next
+        Dim data As New DataSet
+        adapter.Fill(data, "t")
+        Return data.Tables("t")
+    End Function
+End Class
