@@ -42,6 +42,15 @@ Public MustInherit Class TestDb
         Next
     End Sub
 
+    ''' <summary>Raises a control's event as a user would, through its On... method.</summary>
+    Protected Shared Sub Raise(ByVal control As Object, ByVal onMethod As String, ByVal e As EventArgs)
+        Dim t As Type = control.GetType()
+        Do Until t.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) IsNot Nothing
+            t = t.BaseType
+        Loop
+        t.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(control, {e})
+    End Sub
+
     Protected Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim opened = cn.State = ConnectionState.Closed
         If opened Then cn.Open()
