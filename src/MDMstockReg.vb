@@ -709,7 +709,7 @@ Public Class MDMstockReg
     Private Sub makeRegFileComm()
         ds1 = New DataSet
         Dim s, rc As Integer
-        Dim ST1, ST2, ST3, ST5, ST9 As Integer
+        Dim ST1, ST2, ST3, ST4, ST5, ST6, ST9 As Integer
         st = "select * from CommoBlock"
         st = "select * from Commo"
         adp = New OleDb.OleDbDataAdapter(st, cn)
@@ -784,6 +784,24 @@ Public Class MDMstockReg
                         cmd.ExecuteNonQuery
                     End If
                 Next
+                st = "select SDate,sum(Qty) from TransferBCtoBC where ToCommodity='" & comm & "' and  cdate(SDate)>=cdate('" & startDat & "') group by SDate"
+                adp = New OleDb.OleDbDataAdapter(st, cn)
+                Dim Tbc As New DataSet
+                ST6 = adp.Fill(Tbc, "cha")
+                For j As Integer = 0 To ST6 - 1
+                    Dim RegDate As String
+                    Dim RegQty As String
+                    RegDate = Tbc.Tables("cha").Rows(j).Item(0).ToString
+                    RegQty = Tbc.Tables("cha").Rows(j).Item(1).ToString
+                    st = "Update " & comm & " set InTransfer=InTransfer+" & RegQty & " where  SDate='" & RegDate & "'"
+                    cmd = New OleDb.OleDbCommand(st, cn)
+                    rc = cmd.ExecuteNonQuery
+                    If rc = 0 Then
+                        st = "insert into " & comm & " values('" & RegDate & "',0,0,0,0,0," & RegQty & ",'',0,'')"
+                        cmd = New OleDb.OleDbCommand(st, cn)
+                        cmd.ExecuteNonQuery
+                    End If
+                Next
                 'Sale to private
                 st = "select MemoDate,sum(Qty) from MemoMaster mm, MemoItem ii where mm.MemoNo=ii.MemoNo and Commodity='" & comm & "' and  cdate(MemoDate)>=cdate('" & startDat & "') group by MemoDate"
                 adp = New OleDb.OleDbDataAdapter(st, cn)
@@ -813,6 +831,24 @@ Public Class MDMstockReg
                     Dim RegQty As String
                     RegDate = DSale.Tables("cha").Rows(j).Item(0).ToString
                     RegQty = DSale.Tables("cha").Rows(j).Item(1).ToString
+                    st = "Update " & comm & " set OutTransfer=OutTransfer+" & RegQty & " where  SDate='" & RegDate & "'"
+                    cmd = New OleDb.OleDbCommand(st, cn)
+                    rc = cmd.ExecuteNonQuery
+                    If rc = 0 Then
+                        st = "insert into " & comm & " values('" & RegDate & "',0,0,0,0,0,0,''," & RegQty & ",'')"
+                        cmd = New OleDb.OleDbCommand(st, cn)
+                        cmd.ExecuteNonQuery
+                    End If
+                Next
+                st = "select SDate,sum(Qty) from TransferBCtoBC where   FromCommodity='" & comm & "' and  cdate(SDate)>=cdate('" & startDat & "') group by SDate"
+                adp = New OleDb.OleDbDataAdapter(st, cn)
+                Dim Bsale As New DataSet
+                ST4 = adp.Fill(Bsale, "cha")
+                For j As Integer = 0 To ST4 - 1
+                    Dim RegDate As String
+                    Dim RegQty As String
+                    RegDate = Bsale.Tables("cha").Rows(j).Item(0).ToString
+                    RegQty = Bsale.Tables("cha").Rows(j).Item(1).ToString
                     st = "Update " & comm & " set OutTransfer=OutTransfer+" & RegQty & " where  SDate='" & RegDate & "'"
                     cmd = New OleDb.OleDbCommand(st, cn)
                     rc = cmd.ExecuteNonQuery
@@ -962,6 +998,7 @@ Public Class MDMstockReg
             Dim j, tot2 As Double
             Dim l As Integer
             dg1.Columns(0).Width = 130
+            totalRow(dg1)
             l = dg1.Rows.Count() - 1
             Dim Row As DataGridViewRow = dg1.Rows(l)
             j = 0 : tot2 = 0
@@ -980,6 +1017,7 @@ Public Class MDMstockReg
                 Next
                 Row.Cells(i).Value = Format(j, "0.00000")
             Next
+            dg1.AllowUserToAddRows = True
             type = "MDMblock"
             st = "select * from CommoStockTemp order by Commodity"
             stPrint = st

@@ -121,4 +121,14 @@ Module Module1
         ada.SelectCommand.Parameters.AddWithValue("?", dname)
         If ada.Fill(New DataSet, "cha") > 0 Then MsgBox(" Already Exist Challan. for the School " & dname & " of the Month.")
     End Sub
+
+    ''' <summary>
+    ''' Makes the grid's last row, where the forms write their TOTAL row, a row of its own: Mono's
+    ''' grid keeps no values in the line for new rows, as .NET does. The caller lets new rows be
+    ''' added again once the totals are written.
+    ''' </summary>
+    Sub totalRow(ByVal grid As DataGridView)
+        grid.AllowUserToAddRows = False
+        CType(grid.DataSource, DataSet).Tables(grid.DataMember).Rows.Add()
+    End Sub
 End Module

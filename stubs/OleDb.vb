@@ -198,16 +198,18 @@ Namespace Global.System.Data.OleDb
             End Try
         End Function
 
-        ''' <summary>Text for text columns, Double for Jet's Number columns and numeric results.</summary>
+        ''' <summary>Text for text columns, Double for Jet's Number columns and numeric results; text where no value tells.</summary>
         Private Shared Function ColumnType(ByVal declared As String, ByVal rows As List(Of Object()), ByVal i As Integer) As Type
             declared = If(declared, "").ToUpperInvariant()
             If declared.Contains("CHAR") OrElse declared.Contains("TEXT") Then Return GetType(String)
             If declared <> "" Then Return GetType(Double)
+            Dim numeric = False
             For Each values In rows
                 If values(i) Is DBNull.Value OrElse values(i) Is Nothing Then Continue For
                 If Not (TypeOf values(i) Is Long OrElse TypeOf values(i) Is Double OrElse TypeOf values(i) Is Integer) Then Return GetType(String)
+                numeric = True
             Next
-            Return GetType(Double)
+            Return If(numeric, GetType(Double), GetType(String))
         End Function
 
         Private Shared Function ToColumn(ByVal value As Object, ByVal type As Type) As Object

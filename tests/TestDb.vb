@@ -13,6 +13,8 @@ Public MustInherit Class TestDb
     Protected ReadOnly Shown As New List(Of String)
     ''' <summary>The answers the next dialogs get, in order; OK (or Yes) when none is left.</summary>
     Protected ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>The texts the next input boxes get, in order.</summary>
+    Protected ReadOnly Inputs As New Queue(Of String)
     Private WithEvents answerer As New Timer() With {.Interval = 50}
 
     Protected Sub New()
@@ -36,6 +38,13 @@ Public MustInherit Class TestDb
             If Not f.Modal Then Continue For
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Shown.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+            Dim box = AllControls(f).OfType(Of TextBox).FirstOrDefault()
+            Dim ok = AllControls(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text = "OK")
+            If text Is Nothing AndAlso box IsNot Nothing AndAlso ok IsNot Nothing Then
+                box.Text = If(Inputs.Count > 0, Inputs.Dequeue(), "")
+                ok.PerformClick()
+                Continue For
+            End If
             Dim answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             If answer = DialogResult.OK AndAlso f.GetType().Name = "MessageBoxForm" AndAlso CStr(text.GetValue(f)).Contains("?") Then answer = DialogResult.Yes
             f.DialogResult = answer
@@ -50,6 +59,10 @@ Public MustInherit Class TestDb
         Loop
         t.GetMethod(onMethod, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(control, {e})
     End Sub
+
+    Private Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
 
     Protected Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim opened = cn.State = ConnectionState.Closed
