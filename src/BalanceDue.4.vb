@@ -253,7 +253,7 @@ ee:
 
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
 
         ' No filter means every region.
         Dim s As String = ""
@@ -350,6 +350,7 @@ ee:
         dg1.DataSource = dsPri
         dg1.DataMember = "cha"
 
+        totalRow(dg1)
         Dim lastrow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
         Dim totalvalue, totalValue2 As Double
         lastrow.Cells(1).Value = "  TOTAL ="
@@ -369,6 +370,7 @@ ee:
             dg1.Rows(i).Cells(p).Value = Format(totalValue2, "0.00")
             dg1.Rows(i).Cells(p).Style.BackColor = Color.LightPink
         Next
+        dg1.AllowUserToAddRows = True
         dg1.Columns.Add(New DataGridViewCheckBoxColumn() With {.Name = "checkBoxColumn", .HeaderText = ""})
     End Sub
 

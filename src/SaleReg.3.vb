@@ -4,44 +4,7 @@ Partial Public Class SaleReg
     Inherits System.Windows.Forms.Form
 
     Private Sub dgSum_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSum.Click
-        ' Counts every selected cell, blank ones included, so the "Total:(n)" label can exceed the
-        ' number of listed items.
-        Dim totCnt As Integer = dg1.GetCellCount(DataGridViewElementStates.Selected)
-        If totCnt > 0 Then
-            MessageBox.Show("No of cells selected=" & totCnt)
-            If dg1.AreAllCellsSelected(True) = True Then
-                MessageBox.Show("All cells are selected." & totCnt, "Selected Cells")
-
-            Else
-                Try
-                    Dim i As Integer
-                    Dim sb As New System.Text.StringBuilder
-                    Dim t1 As Double = 0.0
-                    For i = 0 To totCnt - 1
-                        ' Blank cells are skipped. Any other cell that CDbl cannot parse throws,
-                        ' and the whole summary is replaced by "Invalid Data."
-                        If dg1.SelectedCells(i).Value.ToString = "" Then
-                        Else
-                            sb.Append("Item " & i + 1 & " : " & dg1.SelectedCells(i).Value.ToString())
-                            t1 = t1 + CDbl(dg1.SelectedCells(i).Value.ToString())
-                            sb.Append(Environment.NewLine)
-                        End If
-                    Next
-                    ' Rounds the running total to five decimals before it is shown. For example,
-                    ' 1.234567 becomes 1.23457.
-                    t1 = Format(t1, "0.00000")
-                    sb.Append("Total:(" & totCnt & ") = " & t1)
-                    Dim sumG As New Sum_Display
-                    sumG.t1.Text = sb.ToString()
-                    sumG.Text = "Selected Cells Values."
-                    sumG.Show()
-                    sumG.Show()
-                Catch
-                    MsgBox("Invalid Data.")
-
-                End Try
-            End If
-        End If
+        sumCells(dg1)
     End Sub
 
     Private Sub cnam_SelectedIndexChanged(ByVal sender As Object, _
