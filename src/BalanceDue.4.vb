@@ -374,4 +374,152 @@ ee:
         dg1.Columns.Add(New DataGridViewCheckBoxColumn() With {.Name = "checkBoxColumn", .HeaderText = ""})
     End Sub
 
+    ''' <summary>
+    ''' Create Challan for Region List: one challan a school and month of the due list shown, in a
+    ''' new batch (TotalAmt), each posted to the stock registers on the challan date, as
+    ''' createALLMemo does for the advice list; then the batch is shown.
+    ''' </summary>
+    Private Sub SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE.Click
+        If Not AddSchool.Enabled Or dg1.ColumnCount = 0 Then MsgBox("At First Show the Due List.") : Exit Sub
+        If ctno.Text = "" Then MsgBox(" Vehicle Not Given.") : Exit Sub
+        If MessageBox.Show(" Confirm to create Challan  of ALL Schools of the List?   ", "Create", _
+               MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+               MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            Dim ds As New DataSet
+            adp = New OleDb.OleDbDataAdapter("select max(TotalAmt) from MemoMaster", cn)
+            adp.Fill(ds, "cha")
+            Dim batch As Double = Val(ds.Tables("cha").Rows(0).Item(0).ToString) + 1
+            Dim dsl As New DataSet
+            adp = New OleDb.OleDbDataAdapter("select * from MemoAdvItemTem order by SchoolName", cn)
+            Dim n As Integer = adp.Fill(dsl, "cha")
+            Dim lst As DataTable = dsl.Tables("cha")
+            Dim made As Integer = 0
+            For m As Integer = 0 To n - 1
+                Dim row As DataRow = lst.Rows(m)
+                Dim tbasi As Double = 0
+                ' The commodity columns stand between Region (6) and TotalQty (the last).
+                For c As Integer = 7 To lst.Columns.Count - 2
+                    tbasi = tbasi + Val(row(c).ToString)
+                Next
+                If tbasi <= 0 Then Continue For
+                ds = New DataSet
+                adp = New OleDb.OleDbDataAdapter("select max(MemoNo) from MemoMaster", cn)
+                adp.Fill(ds, "cha")
+                Dim Channo As Double = busi.Text * 10000 + 1
+                If ds.Tables("cha").Rows(0).Item(0).ToString <> "" Then Channo = ds.Tables("cha").Rows(0).Item(0) + 1
+                For c As Integer = 7 To lst.Columns.Count - 2
+                    Dim qty As Double = Val(row(c).ToString)
+                    If qty <= 0 Then Continue For
+                    ds = New DataSet
+                    adp = New OleDb.OleDbDataAdapter("select * from Commo where Commodity=?", cn)
+                    adp.SelectCommand.Parameters.AddWithValue("?", lst.Columns(c).ColumnName)
+                    adp.Fill(ds, "com")
+                    Dim rate As Double = Val(ds.Tables("com").Rows(0).Item(1).ToString)
+                    cmd = New OleDb.OleDbCommand("INSERT INTO MemoItem VALUES(?,?,?,?,?)", cn)
+                    cmd.Parameters.AddWithValue("?", Channo)
+                    cmd.Parameters.AddWithValue("?", lst.Columns(c).ColumnName)
+                    cmd.Parameters.AddWithValue("?", qty)
+                    cmd.Parameters.AddWithValue("?", rate)
+                    cmd.Parameters.AddWithValue("?", CDbl(Format(rate * qty, "0.00")))
+                    cmd.ExecuteNonQuery()
+                Next
+                cmd = New OleDb.OleDbCommand("INSERT INTO MemoMaster VALUES(?,?,?,?,?,?,?,?,?,'','unlock','',?,?)", cn)
+                For Each v As Object In {Channo, cdat.Text, row("forMonth"), row("Region"), row("SchoolCode"), row("GP"), row("orderNoDate"), ctno.Text.Trim, batch, row("SchoolName"), row("Type")}
+                    cmd.Parameters.AddWithValue("?", v)
+                Next
+                cmd.ExecuteNonQuery()
+                postStock(Channo, "unlock", 1)
+                made = made + 1
+            Next
+            MsgBox("Successfully " & made & " Challan Created. Batch No.=" & batch)
+            new_inv_Click(sender, e)
+            cNo.Text = batch
+            allBal_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The challans of the batch in cNo, in MemoNo order; Nothing (after deleteAll's message) when
+    ''' the batch has none.
+    ''' </summary>
+    Private Function batchMemos() As DataRowCollection
+        Dim ds As New DataSet
+        adp = New OleDb.OleDbDataAdapter("select MemoNo, MemoStatus from MemoMaster where TotalAmt=? order by MemoNo", cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", Val(cNo.Text))
+        If Val(cNo.Text) = 0 Or adp.Fill(ds, "cha") = 0 Then MsgBox(" Invalid Month and Week ") : Return Nothing
+        Return ds.Tables("cha").Rows
+    End Function
+
+    ''' <summary>
+    ''' Delete Batch Challan: each challan of the batch taken back from the registers, if posted,
+    ''' and deleted, as deleteAll does for a month and GP.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Try
+            Dim memos As DataRowCollection = batchMemos()
+            If memos Is Nothing Then Exit Sub
+            If MessageBox.Show(" Confirm Delete ALL Challan s of the Batch? Master and Item data will be deleted permanently.", "Delete", _
+                   MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+                   MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
+                Exit Sub
+            End If
+            If MessageBox.Show(" Are you sure to Delete ALL Challan s.", "Delete", _
+                   MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+                   MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
+                Exit Sub
+            End If
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            For Each memo As DataRow In memos
+                If memo(1).ToString = "lock" Then postStock(memo(0), "lock", -1)
+                For Each tabl As String In {"MemoItem", "MemoMaster"}
+                    cmd = New OleDb.OleDbCommand("delete from " & tabl & " where MemoNo=?", cn)
+                    cmd.Parameters.AddWithValue("?", memo(0))
+                    cmd.ExecuteNonQuery()
+                Next
+            Next
+            MsgBox(" Successfully Delete ALL Memos. No=" & memos.Count)
+            new_inv_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' for School Print Challans: every challan of the batch, as printAll prints a month and GP.
+    ''' </summary>
+    Private Sub PrintChall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintChall.Click
+        Dim memos As DataRowCollection = batchMemos()
+        If memos Is Nothing Then Exit Sub
+        ' One slot more than the challans, as printAll leaves it; SaleReg_PRINT stops before it.
+        ReDim arr(memos.Count)
+        For m As Integer = 0 To memos.Count - 1
+            arr(m) = memos(m)(0)
+        Next
+        [type] = "CashMemoAllPrint"
+        cn.Close()
+        Dim indx As New SaleReg_PRINT
+        indx.Show()
+    End Sub
+
+    ''' <summary>
+    ''' for Driver Print Chit: the batch shown, in the BalanceDuePrint report.
+    ''' </summary>
+    Private Sub printSumm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printSumm.Click
+        If AddSchool.Enabled Or dg1.ColumnCount = 0 Then MsgBox("At First Show Batch.") : Exit Sub
+        stPrint = "select * from MemoAdvItemTem order by ChallanNo,SchoolName"
+        [type] = "ChallanDriver"
+        Dim frmPrint As New SaleReg_PRINT
+        frmPrint.Show()
+    End Sub
+
 End Class

@@ -175,4 +175,49 @@ Module Module1
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Adds (sign 1) or takes back (sign -1) a challan's item quantities in the registers' Sale on
+    ''' its date, inserting a missing day's row, and gives the challan the other status. Only a
+    ''' challan in status fromStatus is touched; returns whether it was. Needs cn open.
+    ''' </summary>
+    Function postStock(ByVal memono As Double, ByVal fromStatus As String, ByVal sign As Integer) As Boolean
+        st = "select  * from MemoMaster where MemoNo=?"
+        adp = New OleDbDataAdapter(st, cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", memono)
+        Dim dsm As New DataSet
+        If adp.Fill(dsm, "cha") = 0 Then MsgBox(" Invalid Challan No.") : Return False
+        If Not dsm.Tables("cha").Rows(0).Item(10).ToString = fromStatus Then
+            MsgBox(" The Challan is already " & IIf(sign > 0, "updated for", "reverted from") & " Stock Register.")
+            Return False
+        End If
+        Dim dad As String = dsm.Tables("cha").Rows(0).Item(1).ToString
+        st = "select  * from MemoItem where MemoNo=?"
+        adp = New OleDbDataAdapter(st, cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", memono)
+        dsm = New DataSet
+        Dim n As Integer = adp.Fill(dsm, "cha")
+        For j As Integer = 0 To n - 1
+            Dim ware As String = dsm.Tables("cha").Rows(j).Item(1).ToString
+            Dim ida As Double = sign * Val(dsm.Tables("cha").Rows(j).Item(2).ToString)
+            st = "select  * from " & ware & " where SDate=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("@SDate", dad)
+            Dim ds5 As New Data.DataSet
+            If adp.Fill(ds5, "cha") = 0 Then
+                st = "insert into " & ware & " values(?,0,0," & ida & ",0,0,0,'',0,'')"
+            Else
+                st = "update " & ware & " set Sale=" & Val(ds5.Tables("cha").Rows(0).Item(3).ToString) + ida & " where SDate=?"
+            End If
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@SDate", dad)
+            cmd.ExecuteNonQuery()
+        Next
+        st = "update MemoMaster set MemoStatus=? where MemoNo=?"
+        cmd = New OleDbCommand(st, cn)
+        cmd.Parameters.AddWithValue("?", IIf(sign > 0, "lock", "unlock"))
+        cmd.Parameters.AddWithValue("?", memono)
+        cmd.ExecuteNonQuery()
+        Return True
+    End Function
 End Module

@@ -116,4 +116,56 @@ Public Class DueTests
         Assert.Equal("SchoolCode", lines(0).Split(vbTab)(0))
         Assert.Equal({"'1", "'2"}, lines.Skip(1).Take(2).Select(Function(x) x.Split(vbTab)(0)).ToArray())
     End Sub
+    <Fact>
+    Public Sub CreatesABatchOfChallansFromTheDueListAndDeletesIt()
+        For Each c In {"AAY_RICE", "AAY_ATTA"}
+            Exec("create table " & c & "(SDate text primary key,Opening number,Received number,Sale number,Shortage number,Closing number,InTransfer Number,FromCommo Text,OutTransfer Number,ToCommo Text)")
+        Next
+        Exec("insert into AAY_RICE values('10-04-2025',0,0,5,0,0,0,'',0,'')")
+        Exec("update Commo set Rate=20 where Commodity='AAY_RICE'")
+        f.Button10.PerformClick()
+        f.cdat.Value = New Date(2025, 4, 10)
+        f.ctno.Text = "WB09"
+        f.SAVE.PerformClick()
+        Dim memos = Rows("select MemoNo, MemoDate, forMonth, DealerCode, Truck, TotalAmt, MemoStatus, Dname from MemoMaster where TotalAmt=8 order by MemoNo")
+        Assert.Equal({"25260002", "10-04-2025", "Apr.2025", "1", "WB09", "8", "lock", "Alpha School"}, memos(0).ItemArray.Select(Function(x) x.ToString).ToArray())
+        Assert.Equal("Beta School", memos(1)("Dname"))
+        Assert.Equal({"AAY_ATTA 4 0", "AAY_RICE 7 140"}, Rows("select Commodity, Qty, Amount from MemoItem where MemoNo=25260002 order by 1").Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
+        Assert.Equal(5.0 + 7 + 6, Rows("select Sale from AAY_RICE where SDate='10-04-2025'")(0)(0))
+        Assert.Equal(4.0, Rows("select Sale from AAY_ATTA where SDate='10-04-2025'")(0)(0))
+        Assert.Equal("8", f.cNo.Text)
+        Assert.Equal({"Alpha School", "Beta School", ""}, Column("SchoolName"))
+        f.Button3.PerformClick()
+        Assert.Equal(0, Rows("select * from MemoMaster where TotalAmt=8").Count)
+        Assert.Equal(1, Rows("select * from MemoItem").Count)
+        Assert.Equal(5.0, Rows("select Sale from AAY_RICE where SDate='10-04-2025'")(0)(0))
+        Assert.Equal(0.0, Rows("select Sale from AAY_ATTA where SDate='10-04-2025'")(0)(0))
+        Assert.Equal({"7"}, f.cNo.Items.Cast(Of String).ToArray())
+        f.cNo.Text = "0"
+        f.Button3.PerformClick()
+        Assert.Equal(" Invalid Month and Week ", Shown.Last())
+    End Sub
+
+    <Fact>
+    Public Sub PrintsTheBatchChallansAndTheDriverChit()
+        Exec("INSERT INTO MemoMaster VALUES(25260002,'03-04-2025','Apr.2025','West','2','Mejia','O1','WB01',7,'','lock','','Beta School','HIGH')")
+        Exec("INSERT INTO MemoItem VALUES(25260002,'AAY_RICE',6,20,120)")
+        Dim printed As New StringWriter
+        Console.SetOut(printed)
+        f.cNo.Text = "7"
+        f.PrintChall.PerformClick()
+        Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
+        Dim lines = printed.ToString.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(2, lines.Count(Function(x) x.StartsWith("cr2_memoAllPrint")))
+        Assert.Contains(lines, Function(x) x.StartsWith("25260001") AndAlso x.Contains("AAY_RICE"))
+        Assert.Contains(lines, Function(x) x.StartsWith("25260002") AndAlso x.Contains("Beta School"))
+        Assert.Equal("2 Challans' Print Completed.", Shown.Last())
+        f.printSumm.PerformClick()
+        Assert.Equal("At First Show Batch.", Shown.Last())
+        f.allBal.PerformClick()
+        f.printSumm.PerformClick()
+        Dim viewer = Application.OpenForms.OfType(Of SaleReg_PRINT).Last().CRV1
+        Assert.Equal("BalanceDuePrint", viewer.ReportSource.GetType().Name)
+        Assert.Equal(2, viewer.Rows.RowCount)
+    End Sub
 End Class
