@@ -196,7 +196,7 @@ Partial Public Class CashMemo
 
             ' Column 10 holding "lock" hides the controls that change or delete the memo. Any
             ' other value shows them.
-            If ds1.Tables("cha").Rows(0)(10).ToString = "lock" Then caddList2.Visible = False : deleList2.Visible = False : cDELETE.Visible = False : cStock.Visible = False _
+            If ds1.Tables("cha").Rows(0)(10).ToString = "lock" Then caddList2.Visible = False : deleList2.Visible = False : cUpdate.Visible = False : cDELETE.Visible = False : cStock.Visible = False _
             Else caddList2.Visible = True : deleList2.Visible = True : cUpdate.Visible = True : cDELETE.Visible = True : cStock.Visible = True
         Catch ex As Exception
             MsgBox(" Selection Error" & ex.ToString)

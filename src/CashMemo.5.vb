@@ -5,7 +5,7 @@ Partial Public Class CashMemo
     ''' Runs only if the dealer name and code match a row in the dealer table; Fill returns the row
     ''' count, so 0 means no match.
     ''' </summary>
-    Private Sub SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE.Click
+    Private Sub SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE.Click, createIndvi.Click
         Dim pd As Integer, dsCash As DataSet
         st = "select * from dealer where Dname=? and DealerCode=?"
         adp = New OleDb.OleDbDataAdapter(st, cn)

@@ -249,12 +249,9 @@ Partial Public Class CashMemo
         Try
             If cWee.Text = "" Or cMon.Text = "" Then MsgBox("   Month or Week Not Given.") : Exit Sub
             If dblo.Text = "" Then MsgBox("  Block Not Given.") : Exit Sub
-            ' This selection also requires forWeek, so only memos stored with that week are
-            ' listed.
-            st = "select  * from MemoMaster where forMonth=? and forWeek=? and  Block=?"
+            st = "select  * from MemoMaster where forMonth=? and  Block=?"
             adp = New OleDb.OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("@forMonth", cMon.Text)
-            adp.SelectCommand.Parameters.AddWithValue("@forWeek", cWee.Text)
             adp.SelectCommand.Parameters.AddWithValue("@Block", dblo.Text)
             Dim ds As New DataSet
             r = adp.Fill(ds, "cha")

@@ -1,3 +1,4 @@
+Imports System.Data.OleDb
 Partial Public Class CashMemo
     Inherits System.Windows.Forms.Form
 
@@ -126,5 +127,121 @@ Partial Public Class CashMemo
         Finally
             cn.Close()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Revert Stock Register for Selected Challan: takes a posted challan's quantities back from
+    ''' the registers and marks it 'unlock'.
+    ''' </summary>
+    Private Sub crevert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crevert.Click
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            If postStock(busi.Text * 10000 + cNo.Text, "lock", -1) Then MsgBox(" Stock Register Reverted.")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+        cNo_SelectedIndexChanged(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' DELETE Old Challan: the shown challan is cancelled. Its rows go to MemoMasterDele and
+    ''' MemoItemDele (the Cancel Challan form shows them), posted quantities are taken back from the
+    ''' registers, and its MemoMaster and MemoItem rows are deleted.
+    ''' </summary>
+    Private Sub cDELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cDELETE.Click, deleteIndvi.Click
+        If MessageBox.Show(" Confirm Delete the Challan? It goes to the Cancelled Challans.", "Delete", _
+               MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+               MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        Try
+            Dim memono As Double = busi.Text * 10000 + cNo.Text
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            For Each tabl As String In {"MemoMaster", "MemoItem"}
+                cmd = New OleDb.OleDbCommand("insert into " & tabl & "Dele select * from " & tabl & " where MemoNo=?", cn)
+                cmd.Parameters.AddWithValue("?", memono)
+                If cmd.ExecuteNonQuery() = 0 And tabl = "MemoMaster" Then MsgBox(" Invalid Challan.") : Exit Sub
+            Next
+            st = "select  * from MemoMaster where MemoStatus='lock' and MemoNo=?"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", memono)
+            If adp.Fill(New DataSet, "cha") <> 0 Then postStock(memono, "lock", -1)
+            For Each tabl As String In {"MemoMaster", "MemoItem"}
+                cmd = New OleDb.OleDbCommand("delete from " & tabl & " where MemoNo=?", cn)
+                cmd.Parameters.AddWithValue("?", memono)
+                cmd.ExecuteNonQuery()
+            Next
+            MsgBox(" Successfully Deleted Challan.")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+        new_inv_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the challans the query finds into cNo with their count, as unUpdatedcm does.
+    ''' </summary>
+    Private Sub memoList(ByVal sql As String, ByVal value As String)
+        Try
+            adp = New OleDbDataAdapter(sql, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", value)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If r = 0 Then MsgBox(" No Challan Present.") : Exit Sub
+            cNo.Items.Clear()
+            cNo.Text = ds.Tables("cha").Rows(0).Item(0).ToString.Substring(4)
+            For i = 0 To r - 1
+                cNo.Items.Add(ds.Tables("cha").Rows(i).Item(0).ToString.Substring(4))
+            Next
+            MsgBox("Challan  Loaded. Now Select Challan . Total No. of Challan =" & r)
+        Catch ex As Exception
+            MsgBox(" Selection Error" + ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Challan of Week: the week is not stored with a challan, so the month's challans.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        memoList("select  * from MemoMaster where forMonth=? order by MemoNo", cMon.Text)
+    End Sub
+
+    Private Sub dealerMemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dealerMemo.Click
+        memoList("select  * from MemoMaster where DealerCode=? order by MemoNo", dcod.Text.Trim)
+    End Sub
+
+    ''' <summary>
+    ''' Show School No.: the school named in dnam fills dcod, its GP, phone, type and region.
+    ''' </summary>
+    Private Sub MemoName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoName.Click
+        Dim ds As New DataSet
+        adp = New OleDbDataAdapter("select * from dealer where Dname=?", cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", dnam.Text.Trim)
+        If adp.Fill(ds, "com") = 0 Then MsgBox(" Invalid School Name.") : Exit Sub
+        Dim row As DataRow = ds.Tables("com").Rows(0)
+        dcod.Text = row(0).ToString : dblo.Text = row(1).ToString : dpho.Text = row(4).ToString
+        sTyp.Text = row(6).ToString : sReg.Text = row(9).ToString
+    End Sub
+
+    Private Sub ctno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctno.Click
+        st = "select Distinct Truck from MemoMaster  order by 1"
+        adp = New OleDb.OleDbDataAdapter(st, cn)
+        ds1 = New DataSet
+        r = adp.Fill(ds1, "cha")
+        ctno.Items.Clear()
+        For i = 0 To r - 1
+            ctno.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
+        Next
+    End Sub
+
+    Private Sub dgSum_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSum.Click
+        sumCells(dg1)
+    End Sub
+
+    Private Sub amt0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles amt0.TextChanged
     End Sub
 End Class

@@ -228,7 +228,7 @@ Partial Public Class CashMemo
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, print.Click, printIndvi.Click
         PrintFlag = 2
         Try
 

@@ -64,6 +64,11 @@ Public MustInherit Class TestDb
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
+    ''' <summary>A click on a control of a form that is not shown.</summary>
+    Protected Shared Sub Click(ByVal control As Control)
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
     Protected Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim opened = cn.State = ConnectionState.Closed
         If opened Then cn.Open()
