@@ -183,35 +183,14 @@ Partial Public Class CashMemo
     End Sub
 
     ''' <summary>
-    ''' Lists the challans the query finds into cNo with their count, as unUpdatedcm does.
-    ''' </summary>
-    Private Sub memoList(ByVal sql As String, ByVal value As String)
-        Try
-            adp = New OleDbDataAdapter(sql, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", value)
-            Dim ds As New DataSet
-            r = adp.Fill(ds, "cha")
-            If r = 0 Then MsgBox(" No Challan Present.") : Exit Sub
-            cNo.Items.Clear()
-            cNo.Text = ds.Tables("cha").Rows(0).Item(0).ToString.Substring(4)
-            For i = 0 To r - 1
-                cNo.Items.Add(ds.Tables("cha").Rows(i).Item(0).ToString.Substring(4))
-            Next
-            MsgBox("Challan  Loaded. Now Select Challan . Total No. of Challan =" & r)
-        Catch ex As Exception
-            MsgBox(" Selection Error" + ex.ToString)
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Challan of Week: the week is not stored with a challan, so the month's challans.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        memoList("select  * from MemoMaster where forMonth=? order by MemoNo", cMon.Text)
+        memoList(cNo, "select  * from MemoMaster where forMonth=? order by MemoNo", cMon.Text)
     End Sub
 
     Private Sub dealerMemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dealerMemo.Click
-        memoList("select  * from MemoMaster where DealerCode=? order by MemoNo", dcod.Text.Trim)
+        memoList(cNo, "select  * from MemoMaster where DealerCode=? order by MemoNo", dcod.Text.Trim)
     End Sub
 
     ''' <summary>

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class CashMemoCancel
     Inherits Form
 
-    Private Sub SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE.Click
+    Private Sub SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE.Click, createIndvi.Click
         ' This runs before the empty-field check, so it runs even when the save is then rejected.
         calcu_Click_1(sender, e)
         If (cNo.Text = "" Or dcod.Text = "" Or dblo.Text = "" Or cMon.Text = "") Then

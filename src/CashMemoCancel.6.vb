@@ -234,7 +234,7 @@ Partial Public Class CashMemoCancel
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, print.Click, printIndvi.Click
         PrintFlag = 2
         Dim f As Object
 
@@ -249,7 +249,7 @@ Partial Public Class CashMemoCancel
                 MsgBox(" Invalid Memo No. or Commodity Not Saved for the Challan .")
                 Return
             End If
-            Dim Cal As New CashMemo_PRINT
+            Dim Cal As New CashMemo_PRINT With {.Dele = "Dele"}
             ' CH and PrintFlag are the values the print form reads.
             CH = CDbl(Me.busi.Text) * 10000 + Me.cNo.Text
             st = "select  * from MemoMasterDele where MemoNo=" & CDbl(Me.busi.Text) * 10000 + Me.cNo.Text

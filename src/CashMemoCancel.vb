@@ -55,7 +55,7 @@ Partial Public Class CashMemoCancel
     ''' These arrays are declared without a size, so each one is Nothing until some code assigns it.
     ''' Reading an element or its Length before that assignment throws a NullReferenceException.
     ''' </summary>
-    Dim u(), t(), teen(), mon() As String
+    Dim u(10), t(9), teen(9), mon(12) As String
     ''' <summary>
     ''' w is Nothing until it is assigned, not an empty string.
     ''' </summary>

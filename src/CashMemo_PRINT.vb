@@ -1,4 +1,6 @@
 Public Class CashMemo_PRINT
+    ''' <summary>"Dele" when the Cancel Challan form prints a cancelled challan.</summary>
+    Friend Dele As String = ""
 
     ''' <summary>
     ''' Builds the print rows for memo CH in the scratch table MemoPrint and binds them to the
@@ -21,7 +23,7 @@ Public Class CashMemo_PRINT
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.ExecuteNonQuery()
             st = "insert into MemoPrint select m.*,Commodity,Qty,Rate,Amount,Amount,Amount,Amount,Amount from MemoMaster m ,Memoitem i where m.MemoNo=? AND (m.MemoNo=i.MemoNo)"
-            st = "insert into MemoPrint select m.*,Commodity,Qty,Rate,Amount from MemoMaster m ,Memoitem i where m.MemoNo=? AND (m.MemoNo=i.MemoNo)"
+            st = "insert into MemoPrint select m.*,Commodity,Qty,Rate,Amount from MemoMaster" & Dele & " m ,Memoitem" & Dele & " i where m.MemoNo=? AND (m.MemoNo=i.MemoNo)"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", CH)
             cmd.ExecuteNonQuery()

@@ -220,4 +220,25 @@ Module Module1
         cmd.ExecuteNonQuery()
         Return True
     End Function
+
+    ''' <summary>
+    ''' Lists the challans the query finds into a form's cNo with their count, as unUpdatedcm does.
+    ''' </summary>
+    Sub memoList(ByVal cNo As ComboBox, ByVal sql As String, ByVal value As String)
+        Try
+            adp = New OleDbDataAdapter(sql, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", value)
+            Dim ds As New DataSet
+            Dim r As Integer = adp.Fill(ds, "cha")
+            If r = 0 Then MsgBox(" No Challan Present.") : Exit Sub
+            cNo.Items.Clear()
+            cNo.Text = ds.Tables("cha").Rows(0).Item(0).ToString.Substring(4)
+            For k As Integer = 0 To r - 1
+                cNo.Items.Add(ds.Tables("cha").Rows(k).Item(0).ToString.Substring(4))
+            Next
+            MsgBox("Challan  Loaded. Now Select Challan . Total No. of Challan =" & r)
+        Catch ex As Exception
+            MsgBox(" Selection Error" + ex.ToString)
+        End Try
+    End Sub
 End Module
