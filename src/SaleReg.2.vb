@@ -41,9 +41,9 @@ Partial Public Class SaleReg
                     If dg1.Columns(j).HeaderText.ToLower.Contains("code") Then
                         xlws.Cells(i + 2, j + 1) = "'" + dg1.Item(j, i).Value.ToString()
                     End If
-                    ' Checked after the other rules, so it wins for a "memono" column; the value
-                    ' must have at least four characters.
-                    If dg1.Columns(j).HeaderText.ToLower.Contains("memono") Then
+                    ' Checked after the other rules, so it wins for a "memono" column; a full memo
+                    ' number loses its four business-year digits.
+                    If dg1.Columns(j).HeaderText.ToLower.Contains("memono") And dg1.Item(j, i).Value.ToString().Length > 4 Then
                         xlws.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString().Substring(4)
                     End If
                 Next
@@ -66,14 +66,16 @@ Partial Public Class SaleReg
 
     End Sub
 
-    Private Sub detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles detail.Click
+    Private Sub detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles detail.Click, Button6.Click, Button8.Click, Button7.Click
+        ' Button7 "Monthly" builds the register of the month in cMon, the others of the dates.
+        If sender Is Button7 And (cMon.Text = "" Or cMon.Text = "NA") Then MsgBox("Month Not Selected") : Exit Sub
         If MessageBox.Show("Wait Until Completion Message Appeared." & System.Environment.NewLine & "Do Not Perform Any Operation. Continue ?", "Details", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
             Exit Sub
         Else
             Cursor = Cursors.WaitCursor
             detail.Enabled = False
-            ti.Text = "Periodic Sale Register"
-            createSaleRepoTable("")
+            ti.Text = IIf(sender Is Button7, "Monthly Sale Register", "Periodic Sale Register")
+            If sender Is Button7 Then createSaleRepoTableMonth("") Else createSaleRepoTable("")
             detail.Enabled = True
             toS.Text = 0.0
             saleRegCreate()

@@ -6,7 +6,7 @@ Partial Public Class SaleReg
     ''' Rebuilds DeliveryTem as a pivot with one row per block, truck and date and one column per
     ''' commodity, then shows it with column and row totals.
     ''' </summary>
-    Sub summRepo(ByVal sss As String)
+    Sub summRepo(ByVal sss As String, ByVal ParamArray vals() As Object)
         Try
             Dim sql, vc As String
             Dim exp As Exception
@@ -43,6 +43,9 @@ Partial Public Class SaleReg
                 ' embed.
                 st = "select Block, Truck, MemoDate, Commodity, count(*), sum(Qty) from MemoMaster mm, MemoItem ii where mm.MemoNo=ii.MemoNo and " & sss & " group by Block, Truck, MemoDate, Commodity order by cdate(MemoDate),Block"
                 adp = New OleDbDataAdapter(st, cn) : Dim ds As New DataSet
+                For Each v As Object In vals
+                    adp.SelectCommand.Parameters.AddWithValue("?", v)
+                Next
                 r = adp.Fill(ds, "cha")
                 For i = 0 To r - 1
                     Vc1 = ds.Tables("cha").Rows(i).Item(0).ToString()
@@ -92,6 +95,7 @@ Partial Public Class SaleReg
 
                 ' The last grid row is used as the totals row. It is also read by the summing
                 ' loops below.
+                totalRow(dg1)
                 Dim l As Integer = dg1.Rows.Count - 1
                 Dim dgr As DataGridViewRow = dg1.Rows(l)
                 Dim TotQty, TotA As Double : TotQty = 0 : TotA = 0
@@ -133,6 +137,7 @@ Partial Public Class SaleReg
                 ' avg still holds the sum for the final grid row, which is the totals row, so this
                 ' shows the grand total of the commodity column totals.
                 toS.Text = Format(avg, "0.00000")
+                dg1.AllowUserToAddRows = True
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -148,6 +153,27 @@ Partial Public Class SaleReg
     Private Function QuoteName(ByVal name As String) As String
         Return "[" & name.Replace("]", "]]") & "]"
     End Function
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        If cMon.Text = "" Or cMon.Text = "NA" Then MsgBox("Month Not Selected") : Exit Sub
+        ds1 = New DataSet : dg1.DataSource = ds1
+        Call summRepo("forMonth=?", cMon.Text)
+    End Sub
+
+    Private Sub cMon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMon.Click
+        st = "select Distinct forMonth from MemoMaster  order by 1"
+        adp = New OleDbDataAdapter(st, cn)
+        ds1 = New DataSet
+        r = adp.Fill(ds1, "cha")
+        cMon.Items.Clear()
+        cMon.Items.Add("NA")
+        For i = 0 To r - 1
+            cMon.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
+        Next
+    End Sub
+
+    Private Sub cMon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMon.SelectedIndexChanged
+    End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ds1 = New DataSet : dg1.DataSource = ds1 : Dim sss As String = ""
@@ -261,6 +287,7 @@ Partial Public Class SaleReg
                     MsgBox("No.of Records=" & r)
                 End If
 
+                totalRow(dg1)
                 Dim l As Integer = dg1.Rows.Count - 1
                 Dim dgr As DataGridViewRow = dg1.Rows(l)
                 Dim TotQty, TotA As Double : TotQty = 0 : TotA = 0
@@ -298,6 +325,7 @@ Partial Public Class SaleReg
                     dg1.Rows(i).Cells(p).Value = Format(avg, "0.00000")
                     dg1.Rows(i).Cells(p).Style.BackColor = Color.LightPink
                 Next
+                dg1.AllowUserToAddRows = True
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -330,6 +358,7 @@ Partial Public Class SaleReg
             co.Text = rc
             dg1.DataSource = ds2 : dg1.DataMember = "cha"
             dg1.Columns(1).Width = 130
+            totalRow(dg1)
             Dim l As Integer = dg1.Rows.Count - 1
             Dim dgr As DataGridViewRow = dg1.Rows(l)
             Dim TotQty, TotA As Double : TotQty = 0 : TotA = 0
@@ -351,6 +380,7 @@ Partial Public Class SaleReg
                 dgr.Cells(i).Value = Format(TotQty, "0.00000")
             Next
             toS.Text = Format(TotQty, "0.00000")
+            dg1.AllowUserToAddRows = True
 
         Catch ex As Exception
             MsgBox(" Selection Error" & ex.ToString)

@@ -74,8 +74,8 @@ Partial Public Class SaleReg
                 truck = ds2.Tables("cha").Rows(i).Item(6).ToString
                 head = ds2.Tables("cha").Rows(i).Item(2).ToString + ", " + ds2.Tables("cha").Rows(i).Item(3).ToString
                 saleRegion = ds2.Tables("cha").Rows(i).Item(7).ToString
-                forMonth = dp1.Text + " - " + dp2.Text
-                period = dp1.Text + " - " + dp2.Text
+                forMonth = cMon.Text
+                period = cMon.Text
                 dname = ds2.Tables("cha").Rows(i).Item(12).ToString
                 addr = ds2.Tables("cha").Rows(i).Item(13).ToString
 
