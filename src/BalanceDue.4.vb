@@ -322,17 +322,6 @@ ee:
         End Try
     End Sub
 
-    Private Sub releaseObject(ByVal obj As Object)
-        Try
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
-            obj = Nothing
-        Catch ex As Exception
-            obj = Nothing
-        Finally
-            GC.Collect()
-        End Try
-    End Sub
-
     ''' <summary>
     ''' Shows the due list of sss in dg1 with its count in co, a TOTAL row, each row's total in
     ''' TotalQty (the last column) and a check box column. Seven fixed columns come before the
@@ -479,11 +468,7 @@ ee:
             If cn.State = ConnectionState.Closed Then cn.Open()
             For Each memo As DataRow In memos
                 If memo(1).ToString = "lock" Then postStock(memo(0), "lock", -1)
-                For Each tabl As String In {"MemoItem", "MemoMaster"}
-                    cmd = New OleDb.OleDbCommand("delete from " & tabl & " where MemoNo=?", cn)
-                    cmd.Parameters.AddWithValue("?", memo(0))
-                    cmd.ExecuteNonQuery()
-                Next
+                deleteMemo(memo(0), "")
             Next
             MsgBox(" Successfully Delete ALL Memos. No=" & memos.Count)
             new_inv_Click(sender, e)

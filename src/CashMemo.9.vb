@@ -168,11 +168,7 @@ Partial Public Class CashMemo
             adp = New OleDb.OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("?", memono)
             If adp.Fill(New DataSet, "cha") <> 0 Then postStock(memono, "lock", -1)
-            For Each tabl As String In {"MemoMaster", "MemoItem"}
-                cmd = New OleDb.OleDbCommand("delete from " & tabl & " where MemoNo=?", cn)
-                cmd.Parameters.AddWithValue("?", memono)
-                cmd.ExecuteNonQuery()
-            Next
+            deleteMemo(memono, "")
             MsgBox(" Successfully Deleted Challan.")
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -197,24 +193,14 @@ Partial Public Class CashMemo
     ''' Show School No.: the school named in dnam fills dcod, its GP, phone, type and region.
     ''' </summary>
     Private Sub MemoName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoName.Click
-        Dim ds As New DataSet
-        adp = New OleDbDataAdapter("select * from dealer where Dname=?", cn)
-        adp.SelectCommand.Parameters.AddWithValue("?", dnam.Text.Trim)
-        If adp.Fill(ds, "com") = 0 Then MsgBox(" Invalid School Name.") : Exit Sub
-        Dim row As DataRow = ds.Tables("com").Rows(0)
+        Dim row As DataRow = dealerRow("Dname", dnam.Text)
+        If row Is Nothing Then MsgBox(" Invalid School Name.") : Exit Sub
         dcod.Text = row(0).ToString : dblo.Text = row(1).ToString : dpho.Text = row(4).ToString
         sTyp.Text = row(6).ToString : sReg.Text = row(9).ToString
     End Sub
 
     Private Sub ctno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctno.Click
-        st = "select Distinct Truck from MemoMaster  order by 1"
-        adp = New OleDb.OleDbDataAdapter(st, cn)
-        ds1 = New DataSet
-        r = adp.Fill(ds1, "cha")
-        ctno.Items.Clear()
-        For i = 0 To r - 1
-            ctno.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
-        Next
+        fillList(ctno, "select Distinct Truck from MemoMaster  order by 1")
     End Sub
 
     Private Sub dgSum_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSum.Click

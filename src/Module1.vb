@@ -241,4 +241,52 @@ Module Module1
             MsgBox(" Selection Error" + ex.ToString)
         End Try
     End Sub
+
+    Sub releaseObject(ByVal obj As Object)
+        Try
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            obj = Nothing
+        Catch ex As Exception
+            obj = Nothing
+        Finally
+            ' Runs a full collection after every single release.
+            GC.Collect()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills a list with the first column of the query's rows, after the items given first.
+    ''' </summary>
+    Sub fillList(ByVal box As ComboBox, ByVal sql As String, ByVal ParamArray firstItems() As String)
+        Dim ada As New OleDbDataAdapter(sql, cn)
+        Dim dl As New DataSet
+        Dim n As Integer = ada.Fill(dl, "cha")
+        box.Items.Clear()
+        box.Items.AddRange(firstItems)
+        For k As Integer = 0 To n - 1
+            box.Items.Add(dl.Tables("cha").Rows(k).Item(0).ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The school (dealer row) whose column holds the value, or Nothing.
+    ''' </summary>
+    Function dealerRow(ByVal column As String, ByVal value As String) As DataRow
+        Dim ada As New OleDbDataAdapter("select * from dealer where " & column & "=?", cn)
+        ada.SelectCommand.Parameters.AddWithValue("?", value.Trim)
+        Dim dl As New DataSet
+        If ada.Fill(dl, "com") = 0 Then Return Nothing
+        Return dl.Tables("com").Rows(0)
+    End Function
+
+    ''' <summary>
+    ''' Deletes a challan's item and master rows, from the Dele tables when dele is "Dele". Needs cn open.
+    ''' </summary>
+    Sub deleteMemo(ByVal memono As Double, ByVal dele As String)
+        For Each tabl As String In {"MemoItem", "MemoMaster"}
+            cmd = New OleDbCommand("delete from " & tabl & dele & " where MemoNo=?", cn)
+            cmd.Parameters.AddWithValue("?", memono)
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
 End Module

@@ -7,18 +7,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class SaleReg
     Inherits System.Windows.Forms.Form
 
-    Private Sub releaseObject(ByVal obj As Object)
-        Try
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
-            obj = Nothing
-        Catch ex As Exception
-            obj = Nothing
-        Finally
-            ' Runs a full collection after every single release.
-            GC.Collect()
-        End Try
-    End Sub
-
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Try
             Dim misval As Object = System.Reflection.Missing.Value

@@ -161,15 +161,7 @@ Partial Public Class SaleReg
     End Sub
 
     Private Sub cMon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMon.Click
-        st = "select Distinct forMonth from MemoMaster  order by 1"
-        adp = New OleDbDataAdapter(st, cn)
-        ds1 = New DataSet
-        r = adp.Fill(ds1, "cha")
-        cMon.Items.Clear()
-        cMon.Items.Add("NA")
-        For i = 0 To r - 1
-            cMon.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
-        Next
+        fillList(cMon, "select Distinct forMonth from MemoMaster  order by 1", "NA")
     End Sub
 
     Private Sub cMon_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMon.SelectedIndexChanged

@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>Cancel Challan (CashMemoCancel), a viewer of cancelled challans. Its Load holds the expiry check.</summary>
 Public Class CancelTests
@@ -41,15 +40,7 @@ Public Class CancelTests
 
     <Fact>
     Public Sub ViewsACancelledChallanWithItsItemsTotalsAndAmountInWords()
-        ' Load fills the words behind the expiry check; the test puts the same words in the arrays.
-        For Each field In {"u| One| Two| Three| Four| Five| Six| Seven| Eight| Nine", "t| Ten| Twenty| Thirty| Fourty| Fifty| Sixty| Seventy| Eighty| Ninety",
-                           "teen| Eleven| Twelve| Thirteen| Fourteen| Fifteen| Sixteen| Seventeen| Eighteen| Nineteen"}
-            Dim words = field.Split("|"c)
-            Dim target = CType(GetType(CashMemoCancel).GetField(words(0), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), String())
-            For k = 1 To words.Length - 1
-                target(k) = words(k)
-            Next
-        Next
+        FillWords(f)
         Click(f.new_inv)
         f.cNo.Text = "0001"
         Assert.Equal({"Alpha School", "1", "WB01"}, {f.dnam.Text, f.dcod.Text, f.ctno.Text})

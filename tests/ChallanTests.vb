@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>Road Challan (CashMemo). Its Load holds the expiry check, so the form is not shown.</summary>
 Public Class ChallanTests
@@ -204,12 +203,7 @@ Public Class ChallanTests
 
     <Fact>
     Public Sub AmountInWords()
-        ' Load fills the words behind the expiry check; the test puts in the same words.
-        For Each field In {"u| One| Two| Three| Four| Five| Six| Seven| Eight| Nine", "t| Ten| Twenty| Thirty| Fourty| Fifty| Sixty| Seventy| Eighty| Ninety",
-                           "teen| Eleven| Twelve| Thirteen| Fourteen| Fifteen| Sixteen| Seventeen| Eighteen| Nineteen"}
-            Dim words = field.Split("|"c)
-            GetType(CashMemo).GetField(words(0), BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, {""}.Concat(words.Skip(1)).ToArray())
-        Next
+        FillWords(f)
         f.gtot.Text = "123415.50"
         Assert.Equal(" One Lac  Twenty  Three Thousand  Four Hundred  Fifteen", f.cinw1.Text)
     End Sub

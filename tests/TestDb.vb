@@ -69,6 +69,16 @@ Public MustInherit Class TestDb
         Raise(control, "OnClick", EventArgs.Empty)
     End Sub
 
+    ''' <summary>Puts in the number words that a challan form's Load fills behind the expiry check.</summary>
+    Protected Shared Sub FillWords(ByVal form As Form)
+        For Each field In {"u| One| Two| Three| Four| Five| Six| Seven| Eight| Nine", "t| Ten| Twenty| Thirty| Fourty| Fifty| Sixty| Seventy| Eighty| Ninety",
+                           "teen| Eleven| Twelve| Thirteen| Fourteen| Fifteen| Sixteen| Seventeen| Eighteen| Nineteen"}
+            Dim words = field.Split("|"c)
+            Dim target = CType(form.GetType().GetField(words(0), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), String())
+            Array.Copy(words, 1, target, 1, words.Length - 1)
+        Next
+    End Sub
+
     Protected Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim opened = cn.State = ConnectionState.Closed
         If opened Then cn.Open()
