@@ -116,7 +116,8 @@ Partial Public Class CashMemo
 
     ''' <summary>
     ''' Update Stock Register: adds the shown challan's quantities to each commodity register's Sale
-    ''' on the challan date, as createALLMemo posts, and marks it 'lock'. A locked challan is left.
+    ''' on the challan date, as createALLMemo posts, marks it 'lock' and shows it again, locked. A
+    ''' locked challan is left.
     ''' </summary>
     Private Sub cStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cStock.Click
         Try
@@ -127,6 +128,7 @@ Partial Public Class CashMemo
         Finally
             cn.Close()
         End Try
+        cNo_SelectedIndexChanged(sender, e)
     End Sub
 
     ''' <summary>

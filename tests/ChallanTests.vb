@@ -7,9 +7,9 @@ Public Class ChallanTests
     Private ReadOnly f As New CashMemo
 
     Public Sub New()
-        ' The date box and the grid work as on the shown form; the form itself is not shown.
+        ' The date box, the grid and the edit buttons work as on the shown form; the form itself is not shown.
         Dim host As New Form
-        host.Controls.AddRange({f.cdat, f.dg1})
+        host.Controls.AddRange({f.cdat, f.dg1, f.caddList2, f.deleList2, f.cUpdate, f.cDELETE, f.cStock})
         host.Show()
         SchoolTests.AddSchool("1", "Onda", "Alpha School", "PRIMARY", "East", "")
         SchoolTests.AddSchool("2", "Mejia", "Beta School", "HIGH", "West", "")
@@ -95,7 +95,11 @@ Public Class ChallanTests
         f.dcod.Text = "1" : f.dnam.Text = "Alpha School" : f.dblo.Text = "Onda" : f.cMon.Text = "Apr.2025"
         f.cdat.Value = New Date(2025, 4, 10)
         f.qty15.Text = "2"
+        For Each button As Control In {f.caddList2, f.deleList2, f.cUpdate, f.cStock}
+            button.Visible = True
+        Next
         Click(f.SAVE)
+        Assert.False(f.caddList2.Visible Or f.deleList2.Visible Or f.cUpdate.Visible Or f.cStock.Visible)
         Dim m = Rows("select MemoNo, MemoDate, DealerCode, Dname, MemoStatus from MemoMaster")(0)
         Assert.Equal({"25260001", "10-04-2025", "1", "Alpha School", "lock"}, m.ItemArray.Select(Function(x) x.ToString).ToArray())
         Assert.Equal({"AAY_ATTA 1.5", "AAY_RICE 2"}, Rows("select Commodity, Qty from MemoItem order by 1").Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
@@ -105,6 +109,9 @@ Public Class ChallanTests
         Click(f.cStock)
         Assert.Equal(" The Challan is already updated for Stock Register.", Shown.Last())
         Assert.Equal(7.0, Sale("AAY_RICE"))
+        Click(f.SAVE)
+        Assert.StartsWith("Already Exist Challan.", Shown.Last())
+        Assert.Equal({1, 2}, {Rows("select * from MemoMaster").Count, Rows("select * from MemoItem").Count})
         f.dnam.Text = "Beta School"
         Click(f.SAVE)
         Assert.Equal("School-No and School-Name not Matching.", Shown.Last())
