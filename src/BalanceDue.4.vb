@@ -71,14 +71,14 @@ Partial Public Class BalanceDue
                             Dim qty As String = ds1.Tables("cha").Rows(i).Item(2).ToString
 
                             Select Case wk
-                                Case "MDM_RICE_M_PRY"
+                                Case "MDM_RICE_M_PRY", "MDM_RICE_PRIMARY"
                                     ' A null sum gives an empty string, and CDbl then throws. The
                                     ' catch below reports it and mc stays 0, so no allotment row
                                     ' is written.
                                     acpry = CDbl(qty)
-                                Case "MDM_RICE_M_UPPER"
+                                Case "MDM_RICE_M_UPPER", "MDM_RICE_UPPER"
                                     acupper = CDbl(qty)
-                                Case "MDM_RICE_PRY_SSK_SUTI" : acsutipry = CDbl(qty)
+                                Case "MDM_RICE_PRY_SSK_SUTI", "MDM_RICE_PrePRIMARY" : acsutipry = CDbl(qty)
                                 Case "MDM_RICE_UPPER_MSK_SUTI" : acsutiupper = CDbl(qty)
                                 ' AAY commodities share slots with the MDM ones (rice with upper,
                                 ' atta with pry, wheat with suti pry). Each case assigns rather
@@ -153,9 +153,9 @@ Partial Public Class BalanceDue
 
                             Select Case wk
 
-                                Case "MDM_RICE_M_PRY" : salepry = CDbl(qty)
-                                Case "MDM_RICE_M_UPPER" : saleupper = CDbl(qty)
-                                Case "MDM_RICE_PRY_SSK_SUTI" : saletipry = CDbl(qty)
+                                Case "MDM_RICE_M_PRY", "MDM_RICE_PRIMARY" : salepry = CDbl(qty)
+                                Case "MDM_RICE_M_UPPER", "MDM_RICE_UPPER" : saleupper = CDbl(qty)
+                                Case "MDM_RICE_PRY_SSK_SUTI", "MDM_RICE_PrePRIMARY" : saletipry = CDbl(qty)
                                 Case "MDM_RICE_UPPER_MSK_SUTI" : saletiupper = CDbl(qty)
                                 Case "AAY_RICE" : saleupper = CDbl(qty)
                                 Case "AAY_ATTA" : salepry = CDbl(qty)

@@ -90,10 +90,13 @@ Public Class DueTests
 
     <Fact>
     Public Sub MonthDuesOfTheRegionOpenTheBalanceReport()
+        Advise("Alpha School", "1", "MDM_RICE_PRIMARY", 10, "East")
+        Exec("INSERT INTO MemoItem VALUES(25260001,'MDM_RICE_PRIMARY',4,20,80)")
         f.cMon.Text = "Apr.2025"
         f.sReg.Text = "East"
         f.Button11.PerformClick()
         Assert.Equal({"Allotment Quantity", "Sale", "Balance"}, Column("Particulars"))
+        Assert.Equal({"10", "4", "6"}, Column("Q01"))
         Assert.Equal({"10", "3", "7"}, Column("Q02"))
         Assert.Equal("All School", Rows("select Daddress from Balance")(0)(0))
         Dim viewer = Application.OpenForms.OfType(Of SaleReg_PRINT).Single().CRV1
@@ -166,6 +169,6 @@ Public Class DueTests
         f.printSumm.PerformClick()
         Dim viewer = Application.OpenForms.OfType(Of SaleReg_PRINT).Last().CRV1
         Assert.Equal("BalanceDuePrint", viewer.ReportSource.GetType().Name)
-        Assert.Equal(2, viewer.Rows.RowCount)
+        Assert.Equal({"3.00", "6.00"}, viewer.Rows.Rows.Cast(Of DataGridViewRow).Select(Function(x) Convert.ToString(x.Cells("TotalQty").Value)).ToArray())
     End Sub
 End Class
