@@ -3,6 +3,7 @@
 -- in Jet. Commo is seeded with the twelve commodities of the Road Challan form (names only), and
 -- SaleReg, SaleRegHead and SaleRegSumm carry one Qty/Amount pair for each, in Commodity order.
 CREATE TABLE Commo(Commodity TEXT COLLATE NOCASE, Rate NUMBER, OpeningQty NUMBER, OpeningDate TEXT COLLATE NOCASE);
+CREATE TABLE NonCommo(Commodity TEXT COLLATE NOCASE, Rate NUMBER, OpeningQty NUMBER, OpeningDate TEXT COLLATE NOCASE);
 CREATE TABLE CommoBlock(Commodity TEXT COLLATE NOCASE, Rate NUMBER, OpeningQty NUMBER, OpeningDate TEXT COLLATE NOCASE, Block TEXT COLLATE NOCASE);
 CREATE TABLE Dealer(DealerCode TEXT COLLATE NOCASE, Block TEXT COLLATE NOCASE, Dname TEXT COLLATE NOCASE, Daddress TEXT COLLATE NOCASE, Phone TEXT COLLATE NOCASE, DnameBng TEXT COLLATE NOCASE, sType TEXT COLLATE NOCASE, Distance NUMBER, TrRate NUMBER, Region TEXT COLLATE NOCASE, Remark TEXT COLLATE NOCASE);
 CREATE TABLE Dealerwish(WishDate TEXT COLLATE NOCASE, SchoolName TEXT COLLATE NOCASE, Reason TEXT COLLATE NOCASE, OperatedBy TEXT COLLATE NOCASE, Remark TEXT COLLATE NOCASE);

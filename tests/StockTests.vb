@@ -58,7 +58,6 @@ Public Class StockTests
 
     <Fact>
     Public Sub NonPdsCreateStockRegisterBuildsUpToToday()
-        Exec("create table NonCommo(Commodity text, Rate number, OpeningQty number, OpeningDate text)")
         Exec("insert into NonCommo values('AAY_RICE', 0, 0, ?)", Now.AddDays(-1).ToString("dd-MM-yyyy"))
         Register(Now.AddDays(-1).ToString("dd-MM-yyyy"), 10, 0, 4)
         Dim m As New MainMenu
