@@ -168,13 +168,23 @@ Public Class ChallanTests
         Assert.Equal(5.0, Sale("AAY_RICE"))
         Assert.Equal("unlock", Rows("select MemoStatus from MemoMaster")(0)(0))
         Click(f.cStock)
+        Memo(1, "Alpha School", "1", "Onda", "lock")
         f.cNo.Text = "0002"
         Click(f.cDELETE)
         Assert.Equal(5.0, Sale("AAY_RICE"))
-        Assert.Equal(0, Rows("select * from MemoMaster").Count + Rows("select * from MemoItem").Count)
+        Assert.Equal(0, Rows("select * from MemoMaster where MemoNo=25260002").Count + Rows("select * from MemoItem").Count)
         Assert.Equal({"25260002 Beta School"}, Rows("select MemoNo, Dname from MemoMasterDele").Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
         Assert.Equal(1, Rows("select * from MemoItemDele where Commodity='AAY_RICE' and Qty=4").Count)
-        Assert.Equal("0001", f.cNo.Text)
+        ' The number is free again: a new challan takes it, and it can be cancelled too.
+        Assert.Equal("0002", f.cNo.Text)
+        Exec("insert into MemoItemTem values('AAY_ATTA', 1.5, 30, 45)")
+        f.dcod.Text = "1" : f.dnam.Text = "Alpha School" : f.dblo.Text = "Onda" : f.cMon.Text = "Apr.2025"
+        Click(f.SAVE)
+        f.cNo.Text = "0002"
+        Click(f.cDELETE)
+        Assert.Equal(" Successfully Deleted Challan.", Shown.Last())
+        Assert.Equal({"25260001"}, Rows("select MemoNo from MemoMaster").Cast(Of DataRow).Select(Function(x) x(0).ToString).ToArray())
+        Assert.Equal({"25260002 Beta School", "25260002 Alpha School"}, Rows("select MemoNo, Dname from MemoMasterDele").Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
     End Sub
 
     <Fact>
