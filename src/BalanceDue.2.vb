@@ -53,16 +53,22 @@ Partial Public Class BalanceDue
             Next
         Next
         oSheet.Cells.EntireColumn.AutoFit()
-        oSheet.SaveAs("report.xls")
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            oSheet.SaveAs(reportPath)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        Finally
+            oBooks.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(oBooks)
 
-        oBooks.Close()
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(oBooks)
-
-        releaseObject(oSheet)
-        MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            releaseObject(oSheet)
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
     ''' <summary>
     ''' This rebuilds the outstanding-quantity table for the chosen dealer name, then shows it. The
@@ -90,7 +96,7 @@ Partial Public Class BalanceDue
         End Try
     End Sub
     ''' <summary>
-    ''' For each dealer row, each month, commodity and memo group of advised quantity is reduced by
+    ''' For each dealer row, each month and commodity total of advised quantity is reduced by
     ''' the delivered quantity. The remainder goes into the MemoAdvItemTem column named after the
     ''' commodity. Dealer columns are read by position (0 code, 1 GP, 2 name, 6 type, 9 region), so
     ''' the dealer table's column order must not change.
@@ -136,7 +142,7 @@ Partial Public Class BalanceDue
 
                 ' OleDb binds ? parameters by position, not by name, so the AddWithValue calls
                 ' must follow the order of the ? marks.
-                st = "select  forMonth,Commodity,sum(Qty),OrderMemo,OrderDate from MemoAdvItem where Dname=? group by forMonth,Commodity,OrderMemo,OrderDate"
+                st = "select  forMonth,Commodity,sum(Qty),min(OrderMemo),min(OrderDate) from MemoAdvItem where Dname=? group by forMonth,Commodity"
 
                 adp = New OleDb.OleDbDataAdapter(st, cn)
                 adp.SelectCommand.Parameters.AddWithValue("@Dname", SchoolName)
@@ -256,6 +262,11 @@ Partial Public Class BalanceDue
         Return "[" & name & "]"
     End Function
 
+    Private Shared Function ToQty(ByVal v As Object) As Single
+        If IsDBNull(v) Then Return 0
+        Return CSng(v)
+    End Function
+
     Private Sub dGod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
@@ -282,14 +293,15 @@ Partial Public Class BalanceDue
             Dim strCat, strComdt As String
             Try
 
-                ' This clears the whole print table, not just this dealer, and any error here is
-                ' ignored.
+                ' This clears the whole print table, not just this dealer, and any error here
+                ' stops the report.
                 st = "delete from retuMasterPrint"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
 
             Catch ex As Exception
-
+                MsgBox(ex.ToString)
+                Exit Sub
             End Try
             riceQty = 0 : riceQtyII = 0 : wheatQty = 0 : wheatQtyII = 0
             phhAttaQty = 0 : aayAttaQty = 0 : sugarQty = 0
@@ -330,9 +342,8 @@ Partial Public Class BalanceDue
                 End If
                 ' Column mapping: RiceBag holds rice, RiceQty holds RKSY_II rice, WheatBag holds
                 ' wheat and WheatQty holds RKSY_II wheat. The quantities are spliced into the SQL
-                ' text in the current culture's number format, so the statement only parses where
-                ' that format uses a decimal point.
-                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Memo Quantity',?,?," & riceQty & "," & riceQtyII & "," & wheatQty & "," & wheatQtyII & "," & phhAttaQty & "," & aayAttaQty & "," & sugarQty & ")"
+                ' text in the invariant number format, which always uses a decimal point.
+                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Memo Quantity',?,?," & riceQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & riceQtyII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wheatQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wheatQtyII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & phhAttaQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & aayAttaQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & sugarQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("@DealerCode", dcod.Text)
                 cmd.Parameters.AddWithValue("@ForMonth", cMon.Text)
@@ -353,21 +364,20 @@ Partial Public Class BalanceDue
                 ds1 = New DataSet
                 Dim r As Integer = adp.Fill(ds1, "cha")
                 ' Rows(0) always exists because SUM returns one row even with no memos. Only the
-                ' first column is tested, so a Null in another column fails conversion and skips
-                ' the delivery insert.
+                ' first column is tested; a Null in another column counts as 0.
                 If ds1.Tables("cha").Rows(0)(0).ToString() = "" Then
                     MsgBox(" No delivery of this Month.")
                 Else
-                    deliQty = ds1.Tables("cha").Rows(0)(0).ToString()
-                    deliQtyII = ds1.Tables("cha").Rows(0)(5).ToString()
-                    deliQty1 = ds1.Tables("cha").Rows(0)(1).ToString()
-                    deliQtyII1 = ds1.Tables("cha").Rows(0)(6).ToString()
-                    deliPhh = ds1.Tables("cha").Rows(0)(2).ToString()
-                    deliAay = ds1.Tables("cha").Rows(0)(3).ToString()
-                    deliSugar = ds1.Tables("cha").Rows(0)(4).ToString()
+                    deliQty = ToQty(ds1.Tables("cha").Rows(0)(0))
+                    deliQtyII = ToQty(ds1.Tables("cha").Rows(0)(5))
+                    deliQty1 = ToQty(ds1.Tables("cha").Rows(0)(1))
+                    deliQtyII1 = ToQty(ds1.Tables("cha").Rows(0)(6))
+                    deliPhh = ToQty(ds1.Tables("cha").Rows(0)(2))
+                    deliAay = ToQty(ds1.Tables("cha").Rows(0)(3))
+                    deliSugar = ToQty(ds1.Tables("cha").Rows(0)(4))
 
                 End If
-                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Delivery Quantity',?,?," & deliQty & "," & deliQtyII & "," & deliQty1 & "," & deliQtyII1 & "," & deliPhh & "," & deliAay & "," & deliSugar & ")"
+                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Delivery Quantity',?,?," & deliQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliQtyII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliQty1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliQtyII1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliPhh.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliAay.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & deliSugar.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("@DealerCode", dcod.Text)
                 cmd.Parameters.AddWithValue("@ForMonth", cMon.Text)
@@ -399,7 +409,7 @@ Partial Public Class BalanceDue
                     retuSugar = ds1.Tables("cha").Rows(0)(4).ToString()
 
                 End If
-                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Return Quantity',?,?," & retuQty & "," & retuQtyII & "," & retuQty1 & "," & retuQtyII1 & "," & retuPhh & "," & retuAay & "," & retuSugar & ")"
+                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Return Quantity',?,?," & retuQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQtyII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQty1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQtyII1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuPhh.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuAay.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuSugar.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("@DealerCode", dcod.Text)
                 cmd.Parameters.AddWithValue("@ForMonth", cMon.Text)
@@ -421,7 +431,7 @@ Partial Public Class BalanceDue
                 BalAay = aayAttaQty - deliAay - retuAay
                 BalSugar = sugarQty - deliSugar - retuSugar
 
-                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Balance Quantity',?,?," & BalRice & "," & BalRiceII & "," & BalWheat & "," & BalWheatII & "," & BalPhh & "," & BalAay & "," & BalSugar & ")"
+                st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Balance Quantity',?,?," & BalRice.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalRiceII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalWheat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalWheatII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalPhh.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalAay.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & BalSugar.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("@DealerCode", dcod.Text)
                 cmd.Parameters.AddWithValue("@ForMonth", cMon.Text)

@@ -52,12 +52,13 @@ Public Class DueTests
 
     <Fact>
     Public Sub RegionDuesAreAdvisedLessDeliveredWithTotals()
+        Exec("insert into MemoAdvItem values('Apr.2025','','Onda','1','Alpha School','AAY_RICE',5,1,'O2','02-04-2025','East','')")
         f.sReg.Text = "East"
         f.blockBal.PerformClick()
         Assert.Equal({"Alpha School", "  TOTAL ="}, Column("SchoolName"))
         Assert.Equal({"4.00", "4.00"}, Column("AAY_ATTA"))
-        Assert.Equal({"7", "7.00"}, Column("AAY_RICE"))
-        Assert.Equal({"11.00", "11.00"}, Column("TotalQty"))
+        Assert.Equal({"12", "12.00"}, Column("AAY_RICE"))
+        Assert.Equal({"16.00", "16.00"}, Column("TotalQty"))
         Assert.Equal("1", f.co.Text)
         Assert.True(f.AddSchool.Enabled)
     End Sub
