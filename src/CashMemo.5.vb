@@ -22,15 +22,17 @@ Partial Public Class CashMemo
         ' dealer lookup first.
         If cNo.Text = "" Or dcod.Text = "" Or dblo.Text = "" Or cMon.Text = "" Then MsgBox(" Empty Data.") : Exit Sub
         Dim dt As String, tm As String, grand As Double
+        Dim tr As OleDb.OleDbTransaction = Nothing
         dt = Format(Date.Now.Day, "00") & "-" & Format(Date.Now.Month, "00") & "-" & Format(Date.Now.Year, "0000")
         tm = Now.Hour.ToString("00") & ":" & Now.Minute.ToString("00") & ":" & Now.Second.ToString("00")
         Try
             If cn.State = ConnectionState.Closed Then cn.Open()
+            tr = cn.BeginTransaction()
             ' The memo number is busi * 10000 + cNo, e.g. busi 12 and cNo 345 give 120345; numbers
             ' from different busi values stay apart only while cNo is below 10000. The ? markers
             ' bind by position, so the parameters below must follow the MemoMaster column order.
             st = "INSERT INTO MemoMaster VALUES(" & (busi.Text * 10000) + cNo.Text & ",?,?,?,?,?,?,?,0,?,'unlock',?,?,?)"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.Parameters.AddWithValue("?", cdat.Text)
             cmd.Parameters.AddWithValue("?", cMon.Text)
             cmd.Parameters.AddWithValue("?", sReg.Text)
@@ -42,90 +44,91 @@ Partial Public Class CashMemo
             cmd.Parameters.AddWithValue("?", rema.Text)
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", sTyp.Text)
-            ' No transaction wraps these inserts, so rows written before a later failure stay in
-            ' the tables.
+            ' These inserts run in one transaction, so a later failure rolls back the rows written
+            ' before it.
             cmd.ExecuteNonQuery()
             ' This reads as (Val(q1) = 0) = False, so only nonzero quantities become item rows;
             ' the same holds for q2 to q12.
             If Val(q1) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q1, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com1.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q2) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q2, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com2.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q3) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q3, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com3.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q4) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q4, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com4.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q5) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q5, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com5.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q6) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q6, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com6.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q7) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q7, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com7.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q8) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q8, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com8.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q9) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q9, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com9.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q10) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q10, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com10.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q11) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q11, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com11.Text)
                 cmd.ExecuteNonQuery()
             End If
             If Val(q12) = 0 = False Then
                 st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?," & Format(q12, "0.00000") & ",0,0)"
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.Parameters.AddWithValue("?", com12.Text)
                 cmd.ExecuteNonQuery()
             End If
             st = "select  * from MemoItemTem"
             adp = New OleDb.OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Transaction = tr
             dsDepo = New DataSet
             itm = adp.Fill(dsDepo, "cha")
             grand = 0.0
-            ' Temporary rows are copied column by column in table order, each in its own Try, so
-            ' one bad row shows a message and the rest are still copied.
+            ' Temporary rows are copied column by column in table order, each in its own Try. A bad
+            ' row shows a message and abandons the whole save, so the memo is not kept without it.
             For i = 0 To itm - 1
                 Dim icode As String, ch As String, qty As String, rat As String
                 icode = dsDepo.Tables("cha").Rows(i).Item(0).ToString
@@ -137,7 +140,7 @@ Partial Public Class CashMemo
                     ' negative are skipped.
                     If Val(ch) <= 0.0 Then Continue For
                     st = "INSERT INTO MemoItem VALUES(" & (busi.Text * 10000) + cNo.Text & ",?,?,?,?)"
-                    cmd = New OleDb.OleDbCommand(st, cn)
+                    cmd = New OleDb.OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", icode)
                     cmd.Parameters.AddWithValue("?", CDbl(ch))
                     cmd.Parameters.AddWithValue("?", CDbl(qty))
@@ -145,17 +148,20 @@ Partial Public Class CashMemo
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MsgBox(cnam.Text & ex.ToString)
+                    Throw
                 End Try
             Next
-            ' The temporary list is emptied even when single rows failed above, since those errors
-            ' never reach the outer handler.
+            ' The temporary list is emptied only after every row is copied.
             st = "delete from MemoItemTem"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.ExecuteNonQuery()
+            tr.Commit()
+            tr = Nothing
             Call showItem((busi.Text * 10000) + cNo.Text)
             cStock_Click(sender, e)
         Catch ex As Exception
             ' Every failure in the block lands here, not only a repeated memo number.
+            If tr IsNot Nothing Then tr.Rollback()
             MsgBox("Already Exist Challan. Check Properly." & Environment.NewLine & ex.ToString)
         Finally
             cn.Close()
@@ -256,7 +262,7 @@ Partial Public Class CashMemo
         qty = qty + (q1 + q2 + q3 + q4 + q5 + q6 + q7 + q8 + q9 + q10 + q11 + q12)
         amt = amt + (Val(amt1.Text) + Val(amt2.Text) + Val(amt3.Text) + Val(amt4.Text) + Val(amt5.Text) + Val(amt6.Text) + Val(amt7.Text) + Val(amt8.Text) + Val(amt9.Text) + Val(amt10.Text) + Val(amt11.Text) + Val(amt12.Text))
         ' This uses the same split as showItem, e.g. 2.35250 shows as 2, 35 and 250.
-        aa = 100000 * qty
+        aa = Math.Round(100000 * qty)
         totqty11.Text = Format(Int(aa / 100000), "0")
         totqty21.Text = Format((Int(aa / 1000) Mod 100), "00")
         totqty31.Text = Format((aa Mod 1000), "000")

@@ -14,6 +14,7 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Private ReadOnly file As String
         Friend Inner As SqliteConnection
+        Friend Pending As OleDbTransaction
 
         Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(CDateFunction))
@@ -57,14 +58,24 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        ''' <summary>As OleDb, one local transaction at a time; Close rolls back one still pending.</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            If Pending IsNot Nothing Then Throw New InvalidOperationException("OleDbConnection does not support parallel transactions.")
+            Pending = New OleDbTransaction(Me)
+            Return Pending
+        End Function
+
         Public Sub Close()
             If Inner Is Nothing Then Return
+            If Pending IsNot Nothing Then Pending.Rollback()
             Inner.Close()
             Inner = Nothing
         End Sub
 
-        ''' <summary>The SQLite command for Jet's SQL, with the parameters bound by position.</summary>
-        Friend Function Prepare(ByVal sql As String, ByVal parameters As OleDbParameterCollection) As SqliteCommand
+        ''' <summary>The SQLite command for Jet's SQL, with the parameters bound by position. As OleDb,
+        ''' a command must carry the connection's pending transaction, and only that one.</summary>
+        Friend Function Prepare(ByVal sql As String, ByVal parameters As OleDbParameterCollection, ByVal transaction As OleDbTransaction) As SqliteCommand
+            If transaction IsNot Pending Then Throw New InvalidOperationException("Execute requires the command to have a transaction object when the connection assigned to the command is in a pending local transaction.")
             Dim command As New SqliteCommand(Translate(sql), Inner)
             For Each value In parameters.Values
                 command.Parameters.Add(New SqliteParameter() With {.Value = value})
@@ -129,9 +140,30 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
+    Public Class OleDbTransaction
+        Private ReadOnly connection As OleDbConnection
+        Private ReadOnly inner As SqliteTransaction
+
+        Friend Sub New(ByVal connection As OleDbConnection)
+            Me.connection = connection
+            inner = connection.Inner.BeginTransaction()
+        End Sub
+
+        Public Sub Commit()
+            inner.Commit()
+            connection.Pending = Nothing
+        End Sub
+
+        Public Sub Rollback()
+            inner.Rollback()
+            connection.Pending = Nothing
+        End Sub
+    End Class
+
     Public Class OleDbCommand
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection()
 
         Public Sub New()
@@ -142,10 +174,15 @@ Namespace Global.System.Data.OleDb
             Me.Connection = connection
         End Sub
 
+        Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
+            Me.New(sql, connection)
+            Me.Transaction = transaction
+        End Sub
+
         ''' <summary>Runs the statement on the open connection and returns the rows affected.</summary>
         Public Function ExecuteNonQuery() As Integer
             If Connection.Inner Is Nothing Then Throw New InvalidOperationException("ExecuteNonQuery requires an open connection.")
-            Using command = Connection.Prepare(CommandText, Parameters)
+            Using command = Connection.Prepare(CommandText, Parameters, Transaction)
                 Return command.ExecuteNonQuery()
             End Using
         End Function
@@ -168,7 +205,7 @@ Namespace Global.System.Data.OleDb
             Dim opened = connection.Inner Is Nothing
             If opened Then connection.Open()
             Try
-                Using command = connection.Prepare(SelectCommand.CommandText, SelectCommand.Parameters)
+                Using command = connection.Prepare(SelectCommand.CommandText, SelectCommand.Parameters, SelectCommand.Transaction)
                     Using reader = command.ExecuteReader()
                         Dim rows As New List(Of Object())
                         While reader.Read()

@@ -86,6 +86,9 @@ Public Class ChallanTests
         Assert.Equal("45.00", f.gtot.Text)
         Click(f.deleList)
         Assert.Equal(0, Rows("select * from MemoItemTem").Count)
+        f.qty10.Text = "0" : f.qty20.Text = "29"
+        Click(f.caddList)
+        Assert.Equal({"0", "29", "000"}, {f.totqty11.Text, f.totqty21.Text, f.totqty31.Text})
     End Sub
 
     <Fact>
