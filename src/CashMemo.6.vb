@@ -17,7 +17,7 @@ Partial Public Class CashMemo
             amt0.Text = dg1.Rows.Item(e.RowIndex).Cells(3).Value
             ' Quantities have five decimals, split into three boxes. For example, 12.34567 becomes
             ' 1234567, which shows as "12", "34" and "567".
-            Dim qty1 As Double = 100000 * dg1.Rows.Item(e.RowIndex).Cells(1).Value
+            Dim qty1 As Double = Math.Round(100000 * CDbl(dg1.Rows.Item(e.RowIndex).Cells(1).Value))
             qty10.Text = Format(Int(qty1 / 100000), "0")
             qty20.Text = Format(Int(qty1 / 1000) Mod 100, "00")
             qty30.Text = Format(qty1 Mod 1000, "000")
@@ -152,6 +152,7 @@ Partial Public Class CashMemo
             Exit Sub
 
         End If
+        Dim tr As OleDbTransaction = Nothing
         Try
             If cNo.Text = "" Or dcod.Text = "" Or dblo.Text = "" Or cMon.Text = "" Or cWee.Text = "" Then
                 MsgBox(" Empty Data.")
@@ -172,12 +173,13 @@ Partial Public Class CashMemo
 
             ' The header is replaced by a delete followed by an insert. The lock field is written
             ' as 'unlock' and the 0 column is reset on every update.
+            tr = cn.BeginTransaction()
             st = "delete from MemoMaster where MemoNo=" & busi.Text * 10000 + cNo.Text
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             cmd.ExecuteNonQuery()
 
             st = "INSERT INTO MemoMaster VALUES(" & busi.Text * 10000 + cNo.Text & ",?,?,?,?,?,?,?,0,?,'unlock',?,?,?)"
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             ' The parameter order must match the column order after MemoNo, skipping the two
             ' literals.
             cmd.Parameters.AddWithValue("?", cdat.Text)
@@ -192,11 +194,14 @@ Partial Public Class CashMemo
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", sTyp.Text)
             cmd.ExecuteNonQuery()
+            tr.Commit()
+            tr = Nothing
             showItem((busi.Text * 10000 + cNo.Text))
             MsgBox(" Successfully Update Challan.")
 
         Catch exp As Exception
-            MsgBox("Duplicate Memo or Empty Data or Improper Data Enter. Check Properly.")
+            If tr IsNot Nothing Then tr.Rollback()
+            MsgBox("Duplicate Memo or Empty Data or Improper Data Enter. Check Properly." & Environment.NewLine & exp.ToString())
         Finally
             cn.Close()
         End Try
@@ -208,6 +213,15 @@ Partial Public Class CashMemo
 
             ' The source memo number is kept before cNo is overwritten with the new number below.
             Dim MemNo As String = IIf(cNo.Text = "", "", cNo.Text)
+
+            st = "select  * from MemoMaster where MemoNo=" & busi.Text * 10000 + MemNo
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds = New DataSet
+            r = adp.Fill(ds, "cha")
+            If (r = 0) Then
+                MsgBox(" Invalid Challan  Code.")
+                Exit Sub
+            End If
 
             ' This takes the highest MemoNo across all rows. With no rows, the memo starts at busi
             ' times 10000 plus 1.
@@ -232,16 +246,6 @@ Partial Public Class CashMemo
             deleList.Visible = True
             caddList2.Visible = False
             deleList2.Visible = False
-
-
-            st = "select  * from MemoMaster where MemoNo=" & busi.Text * 10000 + MemNo
-            adp = New OleDbDataAdapter(st, cn)
-            Dim ds = New DataSet
-            r = adp.Fill(ds, "cha")
-            If (r = 0) Then
-                MsgBox(" Invalid Challan  Code.")
-                Exit Sub
-            End If
 
             Dim sfil As String = "'"
 
@@ -268,7 +272,7 @@ Partial Public Class CashMemo
             ' skipped in this loop.
             For i = 0 To r - 1
                 cha = dsDepo.Tables("cha").Rows(i).Item(0).ToString
-                qty1 = (100000 * dsDepo.Tables("cha").Rows(i).Item(1).ToString)
+                qty1 = Math.Round(100000 * dsDepo.Tables("cha").Rows(i).Item(1).ToString)
                 If (cha = "MDM_RICE_M_PRY") Then
                     qty11.Text = Format(Int(qty1 / 100000), "0")
                     qty21.Text = Format(Int(qty1 / 1000) Mod 100, "00")
