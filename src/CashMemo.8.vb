@@ -131,7 +131,7 @@ Partial Public Class CashMemo
                 Dim rc As Integer
                 rc = adp.Fill(dsItem, "cha")
                 Dim tbasi As Double = 0
-                ' A failing item is skipped silently, and the memo is still written with tbasi
+                ' A failing item is reported and skipped, and the memo is still written with tbasi
                 ' counting only the items that succeeded.
                 For p = 0 To rc - 1
                     Try
@@ -163,8 +163,8 @@ Partial Public Class CashMemo
                         Dim ware As String = com
                         Dim ida As Double = qty
                         ' The commodity name is also the name of its sales register table. A
-                        ' commodity with no such table throws, and the empty Catch below skips
-                        ' that item.
+                        ' commodity with no such table throws, and the Catch below reports and
+                        ' skips that item.
                         st = "select  * from " & ware & " where SDate=?"
                         adp = New OleDb.OleDbDataAdapter(st, cn)
                         adp.SelectCommand.Parameters.AddWithValue("@SDate", dad)
@@ -205,6 +205,7 @@ Partial Public Class CashMemo
                             totw = totw + qty
                         End If
                     Catch ex As Exception
+                        MsgBox(" Challan " & Channo & " item " & (p + 1) & " failed: " & ex.ToString)
                     End Try
                 Next p
                 ' The values follow the MemoMaster column order, with the ? parameters added in
@@ -237,8 +238,9 @@ Partial Public Class CashMemo
             MsgBox("Successfully " & dnam.Items.Count & " Challan Attemted.")
             cnew_Click(sender, e)
         Catch ex As Exception
-            MsgBox("Check Selection.")
+            MsgBox("Check Selection." & Environment.NewLine & ex.ToString)
         Finally
+            Cursor = Cursors.Default
             cn.Close()
         End Try
 
@@ -267,9 +269,9 @@ Partial Public Class CashMemo
             Next
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Exit Sub
         End Try
-        ' This block runs even if the selection above threw, and then it acts on whatever cNo held
-        ' before.
+        ' This block runs only when the selection above succeeded.
         Try
             If MessageBox.Show(" Confirm Delete ALL Challan s of the AdviceList? Master and Item data will be deleted permanently.", "Delete", _
                    MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
@@ -353,6 +355,7 @@ Partial Public Class CashMemo
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            Cursor = Cursors.Default
             cn.Close()
         End Try
     End Sub
@@ -385,14 +388,14 @@ Partial Public Class CashMemo
             MsgBox("Challan  Selected Month and GP, No=" & r)
         Catch ex As Exception
             MsgBox(" Selection Error" & ex.ToString)
+            Exit Sub
         End Try
 
         ' arr ends up one element longer than cNo. The last slot stays unset, and with no items
         ' arr still has two empty elements.
         ReDim arr(1)
 
-        ' If the selection failed, this loop uses the previous cNo list, and the print form still
-        ' opens.
+        ' This loop runs only after a successful selection, and then the print form opens.
         For i = 0 To cNo.Items.Count - 1
             ReDim Preserve arr(i + 1)
 
