@@ -154,6 +154,7 @@ Partial Public Class CashMemoCancel
                 cNo.Items.Add((ds.Tables("cha").Rows(i).Item(0).ToString).Substring(4))
                 rema.Text = ds.Tables("cha").Rows(i).Item(11).ToString
             Next
+            rema.Text = ""
             st = "select max(MemoNo) from MemoMasterDele"
             adp = New OleDb.OleDbDataAdapter(st, cn)
             ds = New DataSet
@@ -257,6 +258,7 @@ Partial Public Class CashMemoCancel
                 cNo.Items.Add((ds1.Tables("cha").Rows(i).Item(0).ToString).Substring(4))
                 rema.Text = ds1.Tables("cha").Rows(i).Item(11).ToString
             Next
+            rema.Text = ""
             ds1 = New DataSet
             dg1.DataSource = ds1
             st = "select max(MemoNo) from MemoMasterDele"
