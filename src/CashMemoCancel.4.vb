@@ -28,13 +28,15 @@ Partial Public Class CashMemoCancel
             ctime1(4) = Now.Second.ToString("00")
             ctime0 = ctime1(0) & ctime1(1) & ctime1(2) & ctime1(3) & ctime1(4)
 
+            Dim tr As OleDbTransaction = Nothing
             Try
                 If cn.State = ConnectionState.Closed Then cn.Open()
+                tr = cn.BeginTransaction()
                 ' The values go in table column order. The 0 and 'unlock' literals fill the ninth
                 ' and eleventh columns, so any change to the table's columns must be mirrored
                 ' here.
                 st = "INSERT INTO MemoMasterDele VALUES(?,?,?,?,?,?,?,?,0,?,'unlock',?,?,?)"
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, tr)
                 ' The memo key is busi × 10000 + cNo, so busi 12 with cNo 345 gives 120345. Keys
                 ' stay distinct only while cNo is below 10000; the same formula is used for every
                 ' row of this memo.
@@ -55,7 +57,7 @@ Partial Public Class CashMemoCancel
                 If Val(q1) <> 0 Then
                     ' The fixed lines store only the quantity, with 0 written for rate and amount.
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com1.Text)
                     ' Formatting then parsing rounds the quantity to five decimals, so 1.234567
@@ -65,7 +67,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q2) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com2.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q2, "0.00000")))
@@ -73,7 +75,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q3) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com3.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q3, "0.00000")))
@@ -81,7 +83,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q4) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com4.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q4, "0.00000")))
@@ -89,7 +91,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q5) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com5.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q5, "0.00000")))
@@ -97,7 +99,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q6) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com6.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q6, "0.00000")))
@@ -105,7 +107,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q7) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com7.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q7, "0.00000")))
@@ -113,7 +115,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q8) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com8.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q8, "0.00000")))
@@ -121,7 +123,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q9) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com9.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q9, "0.00000")))
@@ -129,7 +131,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q10) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com10.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q10, "0.00000")))
@@ -137,7 +139,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q11) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com11.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q11, "0.00000")))
@@ -145,7 +147,7 @@ Partial Public Class CashMemoCancel
                 End If
                 If Val(q12) <> 0 Then
                     st = "INSERT INTO MemoItemDele VALUES(?,?,?,0,0)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                     cmd.Parameters.AddWithValue("?", com12.Text)
                     cmd.Parameters.AddWithValue("?", CDbl(Format(q12, "0.00000")))
@@ -154,6 +156,7 @@ Partial Public Class CashMemoCancel
 
                 st = "select  * from MemoItemDeleTem"
                 adp = New OleDbDataAdapter(st, cn)
+                adp.SelectCommand.Transaction = tr
                 dsDepo = New DataSet()
                 r = adp.Fill(dsDepo, "cha")
                 Dim itm As String
@@ -166,13 +169,13 @@ Partial Public Class CashMemoCancel
                     q0 = dsDepo.Tables("cha").Rows(i)(1).ToString
                     r0 = dsDepo.Tables("cha").Rows(i)(2).ToString
                     a0 = dsDepo.Tables("cha").Rows(i)(3).ToString
-                    ' A bad row is reported and skipped, and the loop goes on. The saved memo can
-                    ' then lack that row even though the header was written.
+                    ' A bad row is reported and the whole save is abandoned, so the memo is not
+                    ' kept without that row.
                     Try
                         ' Zero or negative quantities in the temporary list are never copied.
                         If Val(q0) <= 0 Then Continue For
                         st = "INSERT INTO MemoItemDele VALUES(?,?,?,?,?)"
-                        cmd = New OleDbCommand(st, cn)
+                        cmd = New OleDbCommand(st, cn, tr)
                         cmd.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                         cmd.Parameters.AddWithValue("?", itm)
                         cmd.Parameters.AddWithValue("?", CDbl(q0))
@@ -182,6 +185,7 @@ Partial Public Class CashMemoCancel
 
                     Catch ex As Exception
                         MsgBox(cnam.Text & ex.ToString)
+                        Throw
                     End Try
                 Next
 
@@ -190,14 +194,22 @@ Partial Public Class CashMemoCancel
                 ' The temporary list is cleared only after the copy loop. If an earlier step
                 ' throws, control jumps to the catch and the list is kept.
                 st = "delete from MemoItemDeleTem"
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, tr)
                 cmd.ExecuteNonQuery()
+                tr.Commit()
+                tr = Nothing
                 showItem(CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
                 cStock_Click(sender, e)
 
             Catch ex As Exception
-                ' Every failure shows the same message. Rows inserted before the failure stay in
-                ' the tables, because nothing rolls them back.
+                ' Every failure shows the same message. Rows inserted before the failure are
+                ' rolled back, so none of this memo stays in the tables.
+                If tr IsNot Nothing Then
+                    Try
+                        tr.Rollback()
+                    Catch
+                    End Try
+                End If
                 MsgBox("Already Exist Challan. Check Properly." & Environment.NewLine & ex.ToString)
             Finally
                 cn.Close()
@@ -325,7 +337,7 @@ Partial Public Class CashMemoCancel
         tq = tq + q1 + q2 + q3 + q4 + q5 + q6 + q7 + q8 + q9 + q10 + q11 + q12
         tam1 = tam1 + Val(amt1.Text) + Val(amt2.Text) + Val(amt3.Text) + Val(amt4.Text) + Val(amt5.Text) + Val(amt6.Text) + Val(amt7.Text) + Val(amt8.Text) + Val(amt9.Text) + Val(amt10.Text) + Val(amt11.Text) + Val(amt12.Text)
 
-        Dim vl4 As Double = 100000 * tq
+        Dim vl4 As Double = Math.Round(100000 * tq)
         totqty11.Text = Format(Int(vl4 / 100000), "0")
         totqty21.Text = Format(Int(vl4 / 1000) Mod 100, "00")
         totqty31.Text = Format(vl4 Mod 1000, "000")
