@@ -28,7 +28,7 @@ Partial Public Class CashMemoCancel
             Dim nqt As Double
             ' Quantity is split into three boxes via an integer scaled by 100000. Example: 3.0425
             ' gives 304250, so the boxes show "3", "04" and "250". caddList2 reverses this split.
-            nqt = 100000 * (dg1.Rows(e.RowIndex).Cells(1).Value)
+            nqt = Math.Round(100000 * (dg1.Rows(e.RowIndex).Cells(1).Value))
             qty10.Text = Format(Int(nqt / (100000)), "0")
             qty20.Text = Format(Int(nqt / (1000)) Mod 100, "00")
             qty30.Text = Format(nqt Mod 1000, "000")
@@ -165,6 +165,7 @@ Partial Public Class CashMemoCancel
         End If
 
         Dim ds2 As DataSet
+        Dim tr As OleDbTransaction = Nothing
         Try
 
 
@@ -192,10 +193,11 @@ Partial Public Class CashMemoCancel
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
             End If
+            tr = cn.BeginTransaction()
             ' The header is updated by deleting and reinserting, so every column is rewritten from
             ' the form.
             st = "delete from MemoMasterDele where MemoNo=" & CDbl(busi.Text) * 10000 + CDbl(cNo.Text)
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             cmd.ExecuteNonQuery()
 
 
@@ -207,7 +209,7 @@ Partial Public Class CashMemoCancel
                 & "0" & ",?," _
                 & "'unlock'" & ",?,?,?)"
 
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             cmd.Parameters.AddWithValue("?", cdat.Text)
             cmd.Parameters.AddWithValue("?", cMon.Text)
             cmd.Parameters.AddWithValue("?", sReg.Text)
@@ -220,10 +222,15 @@ Partial Public Class CashMemoCancel
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", sTyp.Text)
             cmd.ExecuteNonQuery()
+            tr.Commit()
+            tr = Nothing
             showItem(CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
             MsgBox(" Successfully Update Challan.")
 
         Catch ex As Exception
+            If tr IsNot Nothing Then
+                tr.Rollback()
+            End If
             MsgBox("Duplicate Memo or Empty Data or Improper Data Enter. Check Properly.")
         Finally
             cn.Close()
@@ -244,6 +251,15 @@ Partial Public Class CashMemoCancel
             Dim sitemT As String
             Dim citem As String
             Dim qt1 As Double
+            st = "select  * from MemoMasterDele where MemoNo=" & CDbl(busi.Text) * 10000 + CDbl(temCno)
+            adp = New OleDbDataAdapter(st, cn)
+            ds2 = New DataSet
+            r = adp.Fill(ds2, "cha")
+            If r = 0 Then
+                MsgBox(" Invalid Challan  Code.")
+                Exit Sub
+            End If
+
             st = "select max(MemoNo) from MemoMasterDele"
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet
@@ -264,17 +280,6 @@ Partial Public Class CashMemoCancel
             deleList.Visible = True
             caddList2.Visible = False
             deleList2.Visible = False
-
-
-
-            st = "select  * from MemoMasterDele where MemoNo=" & CDbl(busi.Text) * 10000 + CDbl(temCno)
-            adp = New OleDbDataAdapter(st, cn)
-            ds2 = New DataSet
-            r = adp.Fill(ds2, "cha")
-            If r = 0 Then
-                MsgBox(" Invalid Challan  Code.")
-                Exit Sub
-            End If
 
             sitemT = "'"
             ' This builds a quoted SQL list such as 'A','B','C' from sitem(1) to sitem(noOfField /
@@ -305,7 +310,7 @@ Partial Public Class CashMemoCancel
             ' dg1_CellClick. Names not matched here leave their boxes unchanged.
             For i = 0 To r - 1
                 citem = dsDepo.Tables("cha").Rows(i).Item(0).ToString
-                qt1 = 100000 * CDbl(dsDepo.Tables("cha").Rows(i).Item(1).ToString)
+                qt1 = Math.Round(100000 * CDbl(dsDepo.Tables("cha").Rows(i).Item(1).ToString))
 
                 If citem = "MDM_RICE_M_PRY" Then
                     qty11.Text = Format(Int(qt1 / (100000)), "0")
