@@ -38,7 +38,7 @@ Public Class CashMemo_PRINT
             ' SUM gives NULL when no commodity name contains RICE, which reads as "", so the total
             ' becomes 0. The update has no WHERE, so every row carries the same total.
             If pds.Tables("INV").Rows(0).Item(0).ToString <> "" Then
-                st = "update MemoPrint set tQtyRice=" & pds.Tables("INV").Rows(0).Item(0).ToString
+                st = "update MemoPrint set tQtyRice=" & Convert.ToString(pds.Tables("INV").Rows(0).Item(0), System.Globalization.CultureInfo.InvariantCulture)
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Else
@@ -55,7 +55,7 @@ Public Class CashMemo_PRINT
             nrows = CInt(adp.Fill(pds, "INV"))
             ' Same rule as rice: no matching commodity gives 0.
             If pds.Tables("INV").Rows(0).Item(0).ToString <> "" Then
-                st = "update MemoPrint set tQtyWheat=" & pds.Tables("INV").Rows(0).Item(0).ToString
+                st = "update MemoPrint set tQtyWheat=" & Convert.ToString(pds.Tables("INV").Rows(0).Item(0), System.Globalization.CultureInfo.InvariantCulture)
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Else
@@ -71,7 +71,7 @@ Public Class CashMemo_PRINT
             pds = New DataSet
             nrows = CInt(adp.Fill(pds, "INV"))
             If pds.Tables("INV").Rows(0).Item(0).ToString <> "" Then
-                st = "update MemoPrint set tQtySugar=" & pds.Tables("INV").Rows(0).Item(0).ToString
+                st = "update MemoPrint set tQtySugar=" & Convert.ToString(pds.Tables("INV").Rows(0).Item(0), System.Globalization.CultureInfo.InvariantCulture)
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Else
@@ -87,7 +87,7 @@ Public Class CashMemo_PRINT
             pds = New DataSet
             nrows = CInt(adp.Fill(pds, "INV"))
             If pds.Tables("INV").Rows(0).Item(0).ToString <> "" Then
-                st = "update MemoPrint set tQtyAtta=" & pds.Tables("INV").Rows(0).Item(0).ToString
+                st = "update MemoPrint set tQtyAtta=" & Convert.ToString(pds.Tables("INV").Rows(0).Item(0), System.Globalization.CultureInfo.InvariantCulture)
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Else
