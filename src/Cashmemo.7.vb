@@ -144,7 +144,7 @@ Partial Public Class CashMemo
                         cmd.ExecuteNonQuery()
                         showTem()
                     Catch ex As Exception
-
+                        MsgBox(" Commodity Insert Error: " & c & ". " + ex.ToString)
                     Finally
 
                     End Try
