@@ -22,6 +22,8 @@ Public Class MDMDealerMR
         Dim xlApp As New Excel.Application
         Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add(misValue)
         Dim xlWorkSheet1 As Excel.Worksheet = xlWorkBook.Sheets("sheet1")
+        Dim fileName As String = System.IO.Path.GetFullPath("report.xls")
+        Try
         For i = 0 To dg1.ColumnCount - 1
             ' Excel cells are 1-based, so grid column i goes to sheet column i + 1.
             xlWorkSheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
@@ -39,16 +41,18 @@ Public Class MDMDealerMR
                 xlWorkSheet1.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString()
             Next
         Next
-        xlWorkSheet1.SaveAs("report.xls", misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue)
-        xlWorkBook.Close(misValue, misValue, misValue)
+        xlWorkSheet1.SaveAs(fileName, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue)
+        Finally
+        xlWorkBook.Close(False, misValue, misValue)
         xlApp.Quit()
         'release the Excel objects after completing the work
         releaseObject(xlApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet1)
-        MsgBox("You can find the file report.xls")
+        End Try
+        MsgBox("You can find the file " & fileName)
         'to fire the exel
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & fileName & """")
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Me.Close()
@@ -193,7 +197,7 @@ Public Class MDMDealerMR
             ' Dealer table's column order exactly.
             st = "insert into Dealer  values(?,?,?,?,?,?,?,?,?,?,?)"
             cmd = New OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("?", dcod.Text)
+            cmd.Parameters.AddWithValue("?", dcod.Text.Trim)
             cmd.Parameters.AddWithValue("?", dblo.Text)
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", dadd.Text)
@@ -237,8 +241,10 @@ Public Class MDMDealerMR
         Try
             ' cn is shared with other handlers, so it is opened only if not already open.
             If cn.State = ConnectionState.Closed Then cn.Open()
+            Dim tr As OleDbTransaction = cn.BeginTransaction()
             st = "delete from Dealer where DealerCode=?"
             cmd = New OleDbCommand(st, cn)
+            cmd.Transaction = tr
             cmd.Parameters.AddWithValue("?", dcod.Text.Trim)
             cmd.ExecuteNonQuery()
             ' The update is a delete followed by a full insert. The eleven values must stay in the
@@ -246,7 +252,8 @@ Public Class MDMDealerMR
             ' distance, rate, region, remark.
             st = "insert into Dealer  values(?,?,?,?,?,?,?,?,?,?,?)"
             cmd = New OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("?", dcod.Text)
+            cmd.Transaction = tr
+            cmd.Parameters.AddWithValue("?", dcod.Text.Trim)
             cmd.Parameters.AddWithValue("?", dblo.Text)
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", dadd.Text)
@@ -258,6 +265,7 @@ Public Class MDMDealerMR
             cmd.Parameters.AddWithValue("?", reg.Text)
             cmd.Parameters.AddWithValue("?", remark)
             cmd.ExecuteNonQuery()
+            tr.Commit()
             MsgBox(" Successfully Updated.")
             Button2_Click(sender, e)
         Catch ex As Exception
