@@ -8,6 +8,7 @@ Public Class MDMstockReg
     Dim u(10), t(9), teen(9) As String
     Dim mon(12) As String
     Dim w As String
+    Dim regFailed As Boolean
 #End Region
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Me.Close()
@@ -42,7 +43,7 @@ Public Class MDMstockReg
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", cMon.Text & ".")
             cmd.ExecuteNonQuery()
-            st = "select SDate as Month,Commodity,format(Opening,'0.00000') as OpeningQty,format(Received,'0.00000') as ReceivedQty,format(InTransfer,'0.00000') as TransferIn,FromCommo,format(Total,'0.00000') as TotalQty,format(Sale,'0.00000') as SaleQty,format(OutTransfer,'0.00000') as TransferOut,ToCommo,format(Shortage,'0.00000') as ShortageQty,format(Closing,'0.00000') as ClosingQty from CommoStockTemp order by commodity"
+            st = "select ToDate as Month,Commodity,format(Opening,'0.00000') as OpeningQty,format(Received,'0.00000') as ReceivedQty,format(InTransfer,'0.00000') as TransferIn,FromCommo,format(Total,'0.00000') as TotalQty,format(Sale,'0.00000') as SaleQty,format(OutTransfer,'0.00000') as TransferOut,ToCommo,format(Shortage,'0.00000') as ShortageQty,format(Closing,'0.00000') as ClosingQty from CommoStockTemp order by commodity"
             adp = New OleDb.OleDbDataAdapter(st, cn)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
@@ -103,10 +104,12 @@ Public Class MDMstockReg
                 r = adp.Fill(ds, "cha")
                 If r = 0 Then
                     MsgBox(cna & " Commodity has not been set with Opening Balance. At first Set Opening Balance.")
+                    regFailed = True
                     Exit Sub
                 End If
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                regFailed = True
                 Exit Sub
             End Try
             s = Format(Date.Now.Day, "00") & "-" & Format(Date.Now.Month, "00") & "-" & Format(Date.Now.Year, "0000")
@@ -187,6 +190,7 @@ Public Class MDMstockReg
             Next
         Catch ex As Exception
             MsgBox(" Selection Error" & ex.ToString)
+            regFailed = True
         Finally
             cn.Close()
         End Try
@@ -508,9 +512,12 @@ Public Class MDMstockReg
 #Region "Stock Create Register"
     Private Sub createStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles createStock.Click
         Me.Cursor = Cursors.WaitCursor
+        regFailed = False
         Try
             makeRegFile()
         Catch ex As Exception
+            regFailed = True
+            MsgBox(ex.ToString)
         End Try
         Try
             st = "select * from Commo order by Commodity"
@@ -521,16 +528,21 @@ Public Class MDMstockReg
                 Try
                     Dim com As String
                     com = ds.Tables("cha").Rows(y).Item(0).ToString
+                    startDat = ds.Tables("cha").Rows(y).Item(3).ToString
                     stockR(com)
                 Catch ex As Exception
+                    regFailed = True
+                    MsgBox(ex.ToString)
                 End Try
             Next
         Catch ex As Exception
+            regFailed = True
+            MsgBox(ex.ToString)
         Finally
             Me.Cursor = Cursors.Default
             cn.Close()
         End Try
-        MsgBox("Stock Register Successfully Created.")
+        If Not regFailed Then MsgBox("Stock Register Successfully Created.")
     End Sub
     Private Sub makeRegFile()
         Dim DD As DataSet
@@ -702,6 +714,7 @@ Public Class MDMstockReg
             Next
         Catch ex As Exception
             MsgBox(ex.ToString)
+            regFailed = True
         Finally
             cn.Close()
         End Try
@@ -880,6 +893,7 @@ Public Class MDMstockReg
             Next
         Catch ex As Exception
             MsgBox(ex.ToString)
+            regFailed = True
         Finally
             cn.Close()
         End Try
@@ -905,9 +919,12 @@ Public Class MDMstockReg
         If Not r = 0 Then
             startDat = ds1.Tables("cha").Rows(0).Item(3).ToString
         End If
+        regFailed = False
         Try
             makeRegFileComm()
         Catch ex As Exception
+            regFailed = True
+            MsgBox(ex.ToString)
         End Try
 
         Try
@@ -922,13 +939,18 @@ Public Class MDMstockReg
                     blm = ds.Tables("cha").Rows(y).Item(0).ToString
                     stockR(blm)
                 Catch ex As Exception
+                    regFailed = True
+                    MsgBox(ex.ToString)
                 End Try
             Next
         Catch ex As Exception
+            regFailed = True
+            MsgBox(ex.ToString)
         Finally
             Me.Cursor = Cursors.Default
             cn.Close()
         End Try
+        If regFailed Then Exit Sub
         MsgBox("Stock Register Successfully Created.")
         Try
             If cn.State = ConnectionState.Closed Then
