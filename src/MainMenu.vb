@@ -205,9 +205,12 @@ Public Class MainMenu
                 ' MainMenu_Load insists on. cdat is compared as text with the stored SDate, so
                 ' both must use that exact form.
                 cdat = ssDate.AddDays(i).ToString.Substring(0, 10)
-                ' p walks the ordered rows and moves only when a row's date equals the current
-                ' day. Rows are therefore expected one per date, in ascending order. Once the rows
-                ' are used up, dos is set to cdat so the day is written with zero movement.
+                ' p walks the ordered rows: rows dated before the current day are passed over, and
+                ' p moves on after a row whose date equals the day. Once the rows are used up, dos
+                ' is set to cdat so the day is written with zero movement.
+                Do While p < totRows AndAlso CDate(ds1.Tables("cha").Rows(p).Item(0).ToString).Date < ssDate.AddDays(i).Date
+                    p += 1
+                Loop
                 If p < totRows Then
                     dos = ds1.Tables("cha").Rows(p).Item(0).ToString
                     sales = ds1.Tables("cha").Rows(p).Item(2).ToString
@@ -243,6 +246,9 @@ Public Class MainMenu
                     musa(i).tota = musa(i).open + musa(i).rece + musa(i).InTr
 
 
+                    If subdo = "" Then
+                        subdo = 0
+                    End If
                     musa(i).sale = CDbl(subdo)
                     musa(i).OutTr = CDbl(outQty)
                     musa(i).ToC = toCom
@@ -350,16 +356,19 @@ Public Class MainMenu
                 Dim coo As String
                 Try
                     coo = ds11.Tables("cha").Rows(i).Item(0).ToString
-                    ' An error for one commodity is swallowed so the remaining commodities are
-                    ' still built.
+                    ' An error for one commodity is shown and then skipped so the remaining
+                    ' commodities are still built.
                     stockR(coo)
                 Catch ex As Exception
-
+                    MsgBox(ex.ToString)
                 End Try
             Next
 
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.ToString)
+            Exit Sub
         Finally
             cn.Close()
         End Try
