@@ -8,11 +8,14 @@ Partial Public Class SaleReg
     Inherits System.Windows.Forms.Form
 
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
+        Dim xlApp As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim xlwb As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlws As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
             Dim misval As Object = System.Reflection.Missing.Value
-            Dim xlApp As New Microsoft.Office.Interop.Excel.Application
-            Dim xlwb As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Add(misval)
-            Dim xlws As Microsoft.Office.Interop.Excel.Worksheet = CType(xlwb.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
+            xlApp = New Microsoft.Office.Interop.Excel.Application
+            xlwb = xlApp.Workbooks.Add(misval)
+            xlws = CType(xlwb.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
             For c As Integer = 0 To dg1.ColumnCount - 1
                 xlws.Cells(1, c + 1) = dg1.Columns(c).HeaderText
             Next
@@ -37,7 +40,8 @@ Partial Public Class SaleReg
                 Next
             Next
             xlws.Cells.EntireColumn.AutoFit()
-            xlws.SaveAs("report.xls")
+            Dim fileName As String = Path.GetFullPath("report.xls")
+            xlws.SaveAs(fileName)
 
             ' The workbook is closed and Excel quit before the COM references are released.
             xlwb.Close()
@@ -45,11 +49,20 @@ Partial Public Class SaleReg
             releaseObject(xlApp)
             releaseObject(xlwb)
             releaseObject(xlws)
+            xlws = Nothing
+            xlwb = Nothing
+            xlApp = Nothing
 
             MsgBox("You can find the file report.xls")
 
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & fileName & """")
         Catch ex As Exception
+            MsgBox("Export Error." & ex.ToString)
+            If xlwb IsNot Nothing Then xlwb.Close(False)
+            If xlApp IsNot Nothing Then xlApp.Quit()
+            If xlws IsNot Nothing Then releaseObject(xlws)
+            If xlwb IsNot Nothing Then releaseObject(xlwb)
+            If xlApp IsNot Nothing Then releaseObject(xlApp)
         End Try
 
     End Sub
