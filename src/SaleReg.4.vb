@@ -376,7 +376,7 @@ Partial Public Class SaleReg
                 Dim d1 As Integer = adp.Fill(dsDepo, "cha")
                 ' Val keeps an empty sum, from a memo with no items, as 0.00.
                 Dim st2 As String = Format(Val(dsDepo.Tables("cha").Rows(0).Item(0).ToString), "0.00")
-                x = "update SaleRegTemp set NFSA=" & st2 & " where DealerCode= ?"
+                x = "update SaleRegTemp set NFSA=NFSA+" & st2 & " where DealerCode= ?"
                 cmd = New OleDbCommand(x, cn)
                 cmd.Parameters.AddWithValue("?", dealer)
                 ' Update-then-insert keeps one SaleRegTemp row per DealerCode. Insert runs only
@@ -427,7 +427,7 @@ Partial Public Class SaleReg
                     If r22 <> 0 Then
                         st2 = Format(Val(dsDepo.Tables("cha").Rows(0).Item(0).ToString), "0.00")
                     End If
-                    x = "update SaleRegTemp set Additional=" & st2 & " where DealerCode=?"
+                    x = "update SaleRegTemp set Additional=Additional+" & st2 & " where DealerCode=?"
                     ' Reads use cn1 but writes go to cn, so additional amounts land in the same
                     ' SaleRegTemp as the NFSA ones.
                     cmd = New OleDbCommand(x, cn)
