@@ -348,7 +348,7 @@ Partial Public Class SaleReg
             Dim updateSt As String = ""
             Dim dynmCol As String = ""
             For k = 0 To rec - 1
-                Me.Enabled = True
+                Me.Enabled = False
                 ' Keeps the form repainting during a long loop.
                 Application.DoEvents()
                 Dim ino = dsDepo.Tables("cha").Rows(k).Item(0).ToString
@@ -417,6 +417,7 @@ Partial Public Class SaleReg
             MsgBox(ex.ToString)
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
+            Me.Enabled = True
             cn.Close()
 
         End Try
