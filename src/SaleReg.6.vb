@@ -99,7 +99,7 @@ Partial Public Class SaleReg
                 Dim l As Integer = dg1.Rows.Count - 1
                 Dim dgr As DataGridViewRow = dg1.Rows(l)
                 Dim TotQty, TotA As Double : TotQty = 0 : TotA = 0
-                dgr.Cells(4).Value = "  TOTAL =" : dgr.DefaultCellStyle.BackColor = Color.LightPink
+                dgr.Cells(3).Value = "  TOTAL =" : dgr.DefaultCellStyle.BackColor = Color.LightPink
                 dgr.DefaultCellStyle.Font = New Font("Tahoma", 9)
                 For i = 4 To dg1.ColumnCount - 1
                     TotQty = 0
