@@ -84,10 +84,15 @@ Public Class SaleReg_PRINT
                             pds = New DataSet
                             r = adp.Fill(pds, "INV")
                             Dim cr2 As New cr2_memoAllPrint
-                            cr2.SetDataSource(pds.Tables("INV"))
-                            ' One copy, not collated, and page range 0 to 0, which prints all
-                            ' pages without a dialog.
-                            cr2.PrintToPrinter(1, False, 0, 0)
+                            Try
+                                cr2.SetDataSource(pds.Tables("INV"))
+                                ' One copy, not collated, and page range 0 to 0, which prints all
+                                ' pages without a dialog.
+                                cr2.PrintToPrinter(1, False, 0, 0)
+                            Finally
+                                cr2.Close()
+                                cr2.Dispose()
+                            End Try
                         Catch ex As Exception
                             MsgBox(ex.ToString)
                         End Try
@@ -99,6 +104,7 @@ Public Class SaleReg_PRINT
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 Finally
+                    Cursor = Cursors.Default
                     ' Closes the connection opened above even when the loop fails.
                     cn.Close()
                 End Try
@@ -152,7 +158,7 @@ Public Class SaleReg_PRINT
                 adp = New OleDb.OleDbDataAdapter(st, cn)
                 pds = New DataSet
                 Dim r As Integer = adp.Fill(pds, "INV")
-                Dim cr1 As New cr2_CommoReg
+                Dim cr1 As New MDMcr2_CommoReg
                 cr1.SetDataSource(pds.Tables("INV"))
                 CRV1.ReportSource = cr1
             ElseIf type = "MDMyear" Then

@@ -27,6 +27,10 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Data = table
         End Sub
 
+        Public Sub Close()
+            Data = Nothing
+        End Sub
+
         Public Sub PrintToPrinter(ByVal copies As Integer, ByVal collated As Boolean, ByVal startPage As Integer, ByVal endPage As Integer)
             Console.WriteLine(Me.GetType().Name)
             If Data Is Nothing Then Return
