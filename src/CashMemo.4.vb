@@ -102,6 +102,7 @@ Partial Public Class CashMemo
                 cNo.Items.Add(ds1.Tables("cha").Rows(i)(0).ToString.Substring(4))
                 rema.Text = ds1.Tables("cha").Rows(i)(11).ToString
             Next
+            rema.Text = ""
 
             st = "select max(MemoNo) from MemoMaster"
             adp = New OleDbDataAdapter(st, cn)
@@ -222,6 +223,7 @@ Partial Public Class CashMemo
                 cNo.Items.Add(ds1.Tables("cha").Rows(i)(0).ToString.Substring(4))
                 rema.Text = ds1.Tables("cha").Rows(i)(11).ToString
             Next
+            rema.Text = ""
 
             ds1 = New DataSet
             dg1.DataSource = ds1
