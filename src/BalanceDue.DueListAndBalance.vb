@@ -399,14 +399,14 @@ Partial Public Class BalanceDue
 
                 If ds1.Tables("cha").Rows(0)(0).ToString() = "" Then
                 Else
-                    retuQty = ds1.Tables("cha").Rows(0)(0).ToString()
+                    retuQty = ToQty(ds1.Tables("cha").Rows(0)(0))
                     ' Returns have no RKSY_II columns, so those returns are always 0.
                     retuQtyII = 0
-                    retuQty1 = ds1.Tables("cha").Rows(0)(1).ToString()
+                    retuQty1 = ToQty(ds1.Tables("cha").Rows(0)(1))
                     retuQtyII1 = 0
-                    retuPhh = ds1.Tables("cha").Rows(0)(2).ToString()
-                    retuAay = ds1.Tables("cha").Rows(0)(3).ToString()
-                    retuSugar = ds1.Tables("cha").Rows(0)(4).ToString()
+                    retuPhh = ToQty(ds1.Tables("cha").Rows(0)(2))
+                    retuAay = ToQty(ds1.Tables("cha").Rows(0)(3))
+                    retuSugar = ToQty(ds1.Tables("cha").Rows(0)(4))
 
                 End If
                 st = "INSERT INTO RetuMasterPrint(RetuDate,DealerCode,ForMonth,RiceBag,RiceQty,WheatBag,WheatQty,PhhAttaQty,AayAttaQty,SugarQty) VALUES('Return Quantity',?,?," & retuQty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQtyII.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQty1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuQtyII1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuPhh.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuAay.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & retuSugar.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
