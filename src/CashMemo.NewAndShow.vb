@@ -211,6 +211,7 @@ Partial Public Class CashMemo
     ''' fields and MemoItemTem as they are.
     ''' </summary>
     Private Sub cnew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cnew.Click
+        Dim remark As String = rema.Text
 
         Try
             st = "select  * from MemoMaster order by MemoNo"
@@ -223,7 +224,7 @@ Partial Public Class CashMemo
                 cNo.Items.Add(ds1.Tables("cha").Rows(i)(0).ToString.Substring(4))
                 rema.Text = ds1.Tables("cha").Rows(i)(11).ToString
             Next
-            rema.Text = ""
+            rema.Text = remark
 
             ds1 = New DataSet
             dg1.DataSource = ds1
