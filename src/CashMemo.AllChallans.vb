@@ -291,13 +291,19 @@ Partial Public Class CashMemo
             Dim memor As Double
             Dim Trtn As Double
             Dim ITrtn As Double
+            Dim tr As OleDb.OleDbTransaction
+            Dim reverted As Boolean
+            Dim deleted As Integer = 0
 
             For k = 0 To cNo.Items.Count - 1
                 memono = cNo.Items(k).ToString
+                tr = cn.BeginTransaction()
+                reverted = True
                 ' Only memos with MemoStatus 'lock' have their quantities taken back out of the
                 ' registers. Memos without it are still deleted below.
                 st = "select  * from MemoMaster where MemoStatus='lock' and MemoNo=" & busi.Text * 10000 + memono
                 adp = New OleDb.OleDbDataAdapter(st, cn)
+                adp.SelectCommand.Transaction = tr
                 dsDepo = New DataSet
                 r = adp.Fill(dsDepo, "cha")
                 If r = 0 Then
@@ -308,6 +314,7 @@ Partial Public Class CashMemo
                     memo = dsDepo.Tables("cha").Rows(0).Item(1).ToString
                     st = "select  * from MemoItem where MemoNo=" & busi.Text * 10000 + memono
                     adp = New OleDb.OleDbDataAdapter(st, cn)
+                    adp.SelectCommand.Transaction = tr
                     dsDepo = New DataSet
                     r = adp.Fill(dsDepo, "cha")
                     memor = 0
@@ -319,12 +326,14 @@ Partial Public Class CashMemo
                             Dim Laitm As Double = dsDepo.Tables("cha").Rows(i).Item(2).ToString
                             st = "select  * from " & Lacna & " where SDate=?"
                             adp = New OleDb.OleDbDataAdapter(st, cn)
+                            adp.SelectCommand.Transaction = tr
                             adp.SelectCommand.Parameters.AddWithValue("@SDate", memo)
                             Dim ds As New Data.DataSet
                             r = adp.Fill(ds, "cha")
 
                             If r = 0 Then
                                 MsgBox("Wrong Commodity=" & Lacna)
+                                reverted = False
                                 Continue For
                             End If
                             Trtn = Val(ds.Tables("cha").Rows(0).Item(3).ToString)
@@ -332,25 +341,29 @@ Partial Public Class CashMemo
                             ' 40.
                             ITrtn = Trtn - Laitm
                             st = "update " & Lacna & " set Sale=" & ITrtn & " where SDate=?"
-                            cmd = New OleDb.OleDbCommand(st, cn)
+                            cmd = New OleDb.OleDbCommand(st, cn, tr)
                             cmd.Parameters.AddWithValue("@SDate", memo)
                             cmd.ExecuteNonQuery()
                         Catch ex As Exception
                             MsgBox(ex.ToString)
+                            reverted = False
                         End Try
                     Next i
                 End If
-                ' The master and item rows are deleted even when the reversal above was skipped or
-                ' failed. No transaction covers these statements.
+                ' A locked challan whose reversal failed for any item keeps its rows, and the items
+                ' already taken back are rolled back with it.
+                If Not reverted Then tr.Rollback() : Continue For
                 st = "delete from MemoMaster where MemoNo=" & busi.Text * 10000 + memono
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.ExecuteNonQuery()
                 st = "delete from MemoItem where MemoNo=" & busi.Text * 10000 + memono
-                cmd = New OleDb.OleDbCommand(st, cn)
+                cmd = New OleDb.OleDbCommand(st, cn, tr)
                 cmd.ExecuteNonQuery()
+                tr.Commit()
+                deleted = deleted + 1
             Next k
             Cursor = Cursors.Default
-            MsgBox(" Successfully Delete ALL Memos. No=" & k)
+            MsgBox(" Successfully Delete ALL Memos. No=" & deleted)
             cnew_Click(sender, e)
         Catch ex As Exception
             MsgBox(ex.ToString)
