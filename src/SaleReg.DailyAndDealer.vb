@@ -395,7 +395,7 @@ Partial Public Class SaleReg
             ' The additional issues come from a separate data source. A failure here is reported
             ' but does not stop the NFSA rows from being shown and copied.
             Try
-                Dim cn1 As New OleDbConnection("Dsn=RationAddi")
+                Dim cn1 As New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=RationAddi.mdb")
                 st = "select  * from MemoMaster where cdate(MemoDate) between cdate(?) and cdate(?) order by cdate(MemoDate),MemoNo"
                 adp = New OleDbDataAdapter(st, cn1)
                 adp.SelectCommand.Parameters.AddWithValue("?", dp1.Text)

@@ -22,14 +22,13 @@ Namespace Global.System.Data.OleDb
             SqliteFunction.RegisterFunction(GetType(ValFunction))
         End Sub
 
-        ''' <summary>Takes "Data Source=FILE" (the Jet password is ignored) or "Dsn=NAME" (the file NAME.mdb).</summary>
+        ''' <summary>Takes "Data Source=FILE"; the Jet password is ignored.</summary>
         Public Sub New(ByVal connectionString As String)
             For Each part In connectionString.Split(";"c)
                 Dim pair = part.Split(New Char() {"="c}, 2)
                 If pair.Length < 2 Then Continue For
                 Select Case pair(0).Trim().ToLowerInvariant()
                     Case "data source" : file = pair(1).Trim()
-                    Case "dsn" : file = pair(1).Trim() & ".mdb"
                 End Select
             Next
         End Sub
