@@ -36,8 +36,8 @@ Partial Public Class BalanceDue
 
                 Dim dea As String = ds.Tables("com").Rows(m).Item(0).ToString
 
-                Dim sName As String = ds.Tables("com").Rows(m).Item(1)
-                Dim dn As String = ds.Tables("com").Rows(m).Item(2)
+                Dim sName As String = ds.Tables("com").Rows(m).Item(1).ToString
+                Dim dn As String = ds.Tables("com").Rows(m).Item(2).ToString
 
                 Dim acpry As Double = 0
                 Dim acupper As Double = 0
