@@ -45,6 +45,9 @@ Public Class ChallanTests
         Click(f.new_inv)
         Assert.Equal({"0003"}, f.cNo.Items.Cast(Of String).ToArray())
         Assert.Equal("0004", f.cNo.Text)
+        f.rema.Text = "Urgent"
+        Click(f.cnew)
+        Assert.Equal({"0004", "Urgent"}, {f.cNo.Text, f.rema.Text})
         f.dblo.Text = "Mejia"
         Click(f.Button5)
         Assert.Equal({"Beta School"}, f.dnam.Items.Cast(Of String).ToArray())
@@ -195,11 +198,14 @@ Public Class ChallanTests
         Memo(1, "Alpha School", "1", "Onda", "lock", "AAY_RICE", 3)
         Memo(2, "Beta School", "2", "Onda", "unlock", "AAY_RICE", 4)
         Memo(3, "Beta School", "2", "Mejia", "unlock", "AAY_RICE", 1)
+        ' AAY_ATTA's register has no row on the challan's date, so challan 4 can't be taken back whole and stays.
+        Memo(4, "Alpha School", "1", "Onda", "lock", "AAY_RICE", 2, "AAY_ATTA", 1)
         f.cMon.Text = "Apr.2025" : f.dblo.Text = "Onda"
         Click(f.deleteAll)
-        Assert.Equal({"25260003"}, Rows("select MemoNo from MemoMaster").Cast(Of DataRow).Select(Function(x) x(0).ToString).ToArray())
-        Assert.Equal(1, Rows("select * from MemoItem").Count)
+        Assert.Equal({"25260003", "25260004"}, Rows("select MemoNo from MemoMaster order by 1").Cast(Of DataRow).Select(Function(x) x(0).ToString).ToArray())
+        Assert.Equal(3, Rows("select * from MemoItem").Count)
         Assert.Equal(2.0, Sale("AAY_RICE"))
+        Assert.Equal({"Wrong Commodity=AAY_ATTA", " Successfully Delete ALL Memos. No=2"}, Shown.Skip(Shown.Count - 2))
     End Sub
 
     <Fact>

@@ -93,6 +93,8 @@ Public Class DueTests
     Public Sub MonthDuesOfTheRegionOpenTheBalanceReport()
         Advise("Alpha School", "1", "MDM_RICE_PRIMARY", 10, "East")
         Exec("INSERT INTO MemoItem VALUES(25260001,'MDM_RICE_PRIMARY',4,20,80)")
+        ' A school with no GP, listed first, does not stop the others.
+        Exec("insert into Dealer(DealerCode, Dname) values('0', 'Gamma School')")
         f.cMon.Text = "Apr.2025"
         f.sReg.Text = "East"
         f.Button11.PerformClick()

@@ -48,6 +48,15 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub DealerAccountAddsTheAdditionalIssuesOfTheSecondDatabase()
+        File.Copy("MDMDistributor.mdb", "RationAddi.mdb")
+        Click(f.dealerAccount)
+        Assert.Equal("Loading Complete.", Shown.Last())
+        Assert.Equal({"100", "80"}, Column("NFSA"))
+        Assert.Equal({"100", "80"}, Column("Additional"))
+    End Sub
+
+    <Fact>
     Public Sub PeriodicRegisterKeepsTheSoldCommoditiesQuantityAndAmount()
         f.Button8.PerformClick()
         Assert.Equal({"1", "2"}, Column("MemoNo"))
